@@ -108,6 +108,7 @@ Module Main
             End If
         Next
 
+        AppDomain.CurrentDomain.SetPrincipalPolicy(Security.Principal.PrincipalPolicy.WindowsPrincipal)
         Define.gbAdmin = My.User.IsInRole(ApplicationServices.BuiltInRole.Administrator)
 
         If Define.gbAdmin = False Then

@@ -20,6 +20,13 @@ Module Status_Display
     ''' <summary>
     ''' Call before the first Tab0_Draw. It blanks the labels and resets the cached drawing state.
     ''' </summary>
+    ''' <summary>
+    ''' Reads the picture through the file API, which accepts the gsAppPath & "\NAME" paths.
+    ''' </summary>
+    Private Function LoadImage(ByVal sFile As String) As Image
+        Return Image.FromStream(New System.IO.MemoryStream(System.IO.File.ReadAllBytes(sFile)))
+    End Function
+
     Sub Tab0_Init_Draw()
 
         'ステータスタブ関連のコントロールを初期化する。
@@ -166,9 +173,8 @@ Module Status_Display
                 MainForm.Label0_1.Font = MSFontNormal
             End If
         End If
-        ' Every branch above sets sIcon. Image.FromFile throws if the gif is missing from
-        ' gsAppPath.
-        MainForm.Pic0.Item(4).Image = Image.FromFile(sIcon)
+        ' Every branch above sets sIcon. LoadImage throws if the gif is missing from gsAppPath.
+        MainForm.Pic0.Item(4).Image = LoadImage(sIcon)
 
         ' With no printer, or no laminator reported, the laminator icon is hidden further down.
         If Define.giPrtMax = 0 Or Define.gtInq.iLaminator = 0 Then
@@ -240,7 +246,7 @@ Module Status_Display
 
         If iLError <> 3 Then
             MainForm.Pic0.Item(5).Visible = True
-            MainForm.Pic0.Item(5).Image = Image.FromFile(sIcon)
+            MainForm.Pic0.Item(5).Image = LoadImage(sIcon)
         Else
             MainForm.Pic0.Item(5).Visible = False
         End If
@@ -285,7 +291,8 @@ Module Status_Display
 
         ' The background is only written when the combined level changes. jiBeforeError = -1
         ' forces a write on the next pass.
-        If iCommonError <> jiBeforeError Then
+        ' Until a page has loaded Document is Nothing; DocumentCompleted then sets the colour.
+        If iCommonError <> jiBeforeError And MainForm.WebBrowser1.Document IsNot Nothing Then
             jiBeforeError = iCommonError
             Select Case iCommonError
                 Case 0
@@ -303,28 +310,28 @@ Module Status_Display
 
         If Define.giPrtMax = 0 Then
             MainForm.Pic0.Item(3).Visible = True
-            MainForm.Pic0.Item(3).Image = Image.FromFile(Define.gsAppPath & "\INK_NONE.gif")
+            MainForm.Pic0.Item(3).Image = LoadImage(Define.gsAppPath & "\INK_NONE.gif")
         Else
             MainForm.Pic0.Item(3).Visible = True
             Select Case Define.gtInfo.iInkCode
                 Case 0
-                    MainForm.Pic0.Item(3).Image = Image.FromFile(Define.gsAppPath & "\YMCK.gif")
+                    MainForm.Pic0.Item(3).Image = LoadImage(Define.gsAppPath & "\YMCK.gif")
                 Case 2
-                    MainForm.Pic0.Item(3).Image = Image.FromFile(Define.gsAppPath & "\YMCKPO.gif")
+                    MainForm.Pic0.Item(3).Image = LoadImage(Define.gsAppPath & "\YMCKPO.gif")
                 Case 3
-                    MainForm.Pic0.Item(3).Image = Image.FromFile(Define.gsAppPath & "\K.gif")
+                    MainForm.Pic0.Item(3).Image = LoadImage(Define.gsAppPath & "\K.gif")
                 Case 4
-                    MainForm.Pic0.Item(3).Image = Image.FromFile(Define.gsAppPath & "\YMCKK.gif")
+                    MainForm.Pic0.Item(3).Image = LoadImage(Define.gsAppPath & "\YMCKK.gif")
                 Case 5
-                    MainForm.Pic0.Item(3).Image = Image.FromFile(Define.gsAppPath & "\YMCKUV.gif")
+                    MainForm.Pic0.Item(3).Image = LoadImage(Define.gsAppPath & "\YMCKUV.gif")
                 Case 6
-                    MainForm.Pic0.Item(3).Image = Image.FromFile(Define.gsAppPath & "\KUVK.gif")
+                    MainForm.Pic0.Item(3).Image = LoadImage(Define.gsAppPath & "\KUVK.gif")
                 Case Else
-                    MainForm.Pic0.Item(3).Image = Image.FromFile(Define.gsAppPath & "\INKUNK.gif")
+                    MainForm.Pic0.Item(3).Image = LoadImage(Define.gsAppPath & "\INKUNK.gif")
             End Select
         End If
         MainForm.Pic0.Item(0).Visible = True
-        MainForm.Pic0.Item(0).Image = Image.FromFile(Define.gsAppPath & "\600DPI.gif")
+        MainForm.Pic0.Item(0).Image = LoadImage(Define.gsAppPath & "\600DPI.gif")
 
         Tab0_Variable_Draw()
 
