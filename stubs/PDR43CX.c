@@ -8,7 +8,7 @@
  *
  * State file: "key = value" lines, '#' starts a comment line.
  *     printers = N            how many printers are connected: the first N [printer n] sections
- *                             (sections past N are kept but not found by a scan)
+ *                             (sections past N are kept, as printers unplugged)
  *     [printer n]             n = 0, 1, ...; each section holds:
  *     slot, scsi              ids that ScanPrinter/ScanPrinterNext report and every call names
  *                             the printer by; the program shows scsi + 1 as "USB:Unit<scsi+1>"
