@@ -395,7 +395,7 @@ Module Define
         ''' Loop bounds match the sizes set by Initialize, so tSrc must have been initialized or the
         ''' reads fail.
         ''' </summary>
-        Public Sub Copy(ByVal tDst As typINFORMATION, ByVal tSrc As typINFORMATION)
+        Public Sub Copy(ByRef tDst As typINFORMATION, ByVal tSrc As typINFORMATION)
             Dim i As Integer
 
             tDst = tSrc
