@@ -1,0 +1,99 @@
+Imports System.Windows.Forms
+
+''' <summary>
+''' Runs the program's own code inside the test process: the stand-ins' state files and the INI
+''' beside the test assembly, MainForm built and loaded as at a start, and the program's message
+''' boxes answered in turn and recorded.
+''' </summary>
+Friend Module TestSupport
+
+    ''' <summary>The texts of the message boxes the program showed since the last StartProgram.</summary>
+    Public Messages As New List(Of String)
+    Private ReadOnly Replies As New Queue(Of Boolean)
+    Private WithEvents Closer As Timer
+
+    Public ReadOnly Property Folder() As String
+        Get
+            Return IO.Path.GetDirectoryName(GetType(TestSupport).Assembly.Location)
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' Starts the program on fresh state: the given text replaces a stand-in's state file (Nothing
+    ''' removes it, so the stand-in writes its defaults), the INI is removed unless kept, then
+    ''' MainForm is created and shown, which runs the program's initialisation and load.
+    ''' </summary>
+    Public Function StartProgram(Optional ByVal sUsbState As String = Nothing, Optional ByVal sNetState As String = Nothing,
+                                 Optional ByVal bKeepIni As Boolean = False) As MainForm
+        StopProgram()
+        Environment.CurrentDirectory = Folder
+        WriteState("PDR43CX.state.txt", sUsbState)
+        WriteState("PDR44CX.state.txt", sNetState)
+        If Not bKeepIni Then IO.File.Delete(IO.Path.Combine(Folder, "StatusMonitor.ini"))
+        Messages.Clear()
+        Replies.Clear()
+        StartCloser()
+        Dim frm As MainForm = StatusMonitor.My.MyProject.Forms.MainForm
+        frm.Show()
+        Application.DoEvents()
+        Return frm
+    End Function
+
+    ''' <summary>Disposes MainForm and the tray form, so the next start builds them anew.</summary>
+    Public Sub StopProgram()
+        If StatusMonitor.My.MyProject.Forms.m_MainForm IsNot Nothing Then
+            StatusMonitor.My.MyProject.Forms.MainForm.Timer1.Enabled = False
+            StatusMonitor.My.MyProject.Forms.MainForm = Nothing
+        End If
+        StatusMonitor.My.MyProject.Forms.TaskbarIcon = Nothing
+    End Sub
+
+    Private Sub WriteState(ByVal sName As String, ByVal sText As String)
+        Dim sPath As String = IO.Path.Combine(Folder, sName)
+        If sText Is Nothing Then
+            IO.File.Delete(sPath)
+        Else
+            IO.File.WriteAllText(sPath, sText)
+        End If
+    End Sub
+
+    ''' <summary>The stand-in's state file as it stands now.</summary>
+    Public Function ReadState(ByVal sName As String) As String
+        Return IO.File.ReadAllText(IO.Path.Combine(Folder, sName))
+    End Function
+
+    ''' <summary>The next message boxes are answered in this order; past the list they are accepted.</summary>
+    Public Sub Answer(ByVal ParamArray bAccept() As Boolean)
+        For Each b As Boolean In bAccept
+            Replies.Enqueue(b)
+        Next
+    End Sub
+
+    Private Sub StartCloser()
+        If Closer Is Nothing Then
+            Closer = New Timer With {.Interval = 30}
+            Closer.Start()
+        End If
+    End Sub
+
+    ' Mono's message box is a form of its own; its text and buttons are in private fields.
+    Private Sub Closer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Closer.Tick
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
+            If f.GetType().Name = "MessageBoxForm" AndAlso f.Visible Then
+                Dim flags As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+                Messages.Add(CStr(f.GetType().GetField("msgbox_text", flags).GetValue(f)))
+                Dim buttons As MessageBoxButtons = CType(f.GetType().GetField("msgbox_buttons", flags).GetValue(f), MessageBoxButtons)
+                Dim bAccept As Boolean = If(Replies.Count > 0, Replies.Dequeue(), True)
+                Select Case buttons
+                    Case MessageBoxButtons.YesNo, MessageBoxButtons.YesNoCancel
+                        f.DialogResult = If(bAccept, DialogResult.Yes, DialogResult.No)
+                    Case MessageBoxButtons.OK
+                        f.DialogResult = DialogResult.OK
+                    Case Else
+                        f.DialogResult = If(bAccept, DialogResult.OK, DialogResult.Cancel)
+                End Select
+            End If
+        Next
+    End Sub
+
+End Module
