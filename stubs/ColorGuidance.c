@@ -13,20 +13,27 @@
  *
  * GetGuidanceColorCode(id, front, back, cardFix) fills 30 OLE colours (0x00BBGGRR) in each of
  * the three arrays, last grid cell first (SetGuidelineB stores entry i in cell 29 - i), and
- * returns 7 (bits 1, 2 and 4: all three filled); a bad id gives -1. Each cell is coloured as if
- * that cell were chosen, the other settings staying as they are:
- *     heat of a retransfer side  h = rtTemp + (5 - speed)                      0-9
- *     card-fix correction        c = OFF ? 0 : cfTemp + (4 - cfSpeed) + 1       0-10
- *     bend = | max(0, hFront + hBack - (8 + 3 * card)) - c |
- * A retransfer cell with h < 2 is pale blue (too little heat to transfer); otherwise a cell is
- * green for bend 0-1, yellow for 2-3 and pink from 4.  A retransfer cell's row is also the other
- * side's row (both sides share one temperature).
+ * returns 7 (bits 1, 2 and 4: all three filled); a bad id gives -1.
+ *
+ * Retransfer grids (cell = temp * 6 + 5 - speed): the page says transfer and heat deformation
+ * grow towards the upper right, i.e. with temperature and speed value, and its legend gives the
+ * colours. Each cell is judged as if it were chosen, the other settings staying as they are (the
+ * other side moves to the same temperature row):
+ *     heat of a side        h = temp + speed                                  0-9
+ *     card-fix correction   c = OFF ? 0 : cfTemp + (4 - cfSpeed) + 1           0-10
+ *     bend = max(0, hFront + hBack - (8 + 3 * card) - c)
+ *     h < 2: transfer fails (RGB 128,128,255); else temp 2 and speed 2 + card: standard (lime);
+ *     else bend 0-1: right range (cyan), 2-4: warps (yellow), 5 and more: do not set (red).
+ * Card-fix grid (cell = cfTemp * 5 + cfSpeed): the page says correction grows from lower left to
+ * upper right and that one colour means one strength, so a cell's colour shows its strength
+ * cfTemp + (4 - cfSpeed), 0-9, from pale yellow RGB(255,255,204) to orange RGB(255,102,0).
  */
 
-#define COLOR_COLD  0xFFC8A0    /* RGB(160, 200, 255) */
-#define COLOR_GOOD  0x90EE90    /* RGB(144, 238, 144) */
-#define COLOR_WARN  0x80FFFF    /* RGB(255, 255, 128) */
-#define COLOR_BEND  0xA0A0FF    /* RGB(255, 160, 160) */
+#define COLOR_STANDARD  0x00FF00    /* the legend's colours: Lime */
+#define COLOR_RANGE     0xFFFF00    /* Cyan */
+#define COLOR_WARP      0x00FFFF    /* Yellow */
+#define COLOR_FAIL      0xFF8080    /* RGB(128, 128, 255) */
+#define COLOR_NEVER     0x0000FF    /* Red */
 
 int GetColorGuidanceID(int iCard, int iRfTemp, int iRfFrontVelocity, int iRfBackVelocity,
                        int iCfTemp, int iCfVelocity)
@@ -47,25 +54,27 @@ int GetColorGuidanceID(int iCard, int iRfTemp, int iRfFrontVelocity, int iRfBack
 
 static int bend(int card, int hFront, int hBack, int correction)
 {
-    int excess = hFront + hBack - (8 + 3 * card);
+    int b = hFront + hBack - (8 + 3 * card) - correction;
 
-    if (excess < 0)
-        excess = 0;
-    return excess > correction ? excess - correction : correction - excess;
+    return b > 0 ? b : 0;
 }
 
-static int color(int b)
+static int color(int card, int temp, int speed, int b)
 {
+    if (temp + speed < 2)
+        return COLOR_FAIL;
+    if (temp == 2 && speed == 2 + card)
+        return COLOR_STANDARD;
     if (b <= 1)
-        return COLOR_GOOD;
-    if (b <= 3)
-        return COLOR_WARN;
-    return COLOR_BEND;
+        return COLOR_RANGE;
+    if (b <= 4)
+        return COLOR_WARP;
+    return COLOR_NEVER;
 }
 
 int GetGuidanceColorCode(int iGid, int *iFrontColor, int *iBackColor, int *iCardFixColor)
 {
-    int id = iGid, card, temp, front, back, cf, cfSpeed, correction, cell, row, col, heat;
+    int id = iGid, card, front, back, cf, cfSpeed, correction, cell, row, speed, k;
 
     if (iGid < 0 || iGid >= 3 * 5 * 6 * 6 * 7 * 5)
         return -1;
@@ -73,26 +82,20 @@ int GetGuidanceColorCode(int iGid, int *iFrontColor, int *iBackColor, int *iCard
     cf = id % 7; id /= 7;
     back = id % 6; id /= 6;
     front = id % 6; id /= 6;
-    temp = id % 5;
-    card = id / 5;
+    card = id / 5;                      /* the temperature row, id % 5, is each cell's own */
     correction = (cf == 6) ? 0 : cf + (4 - cfSpeed) + 1;
 
-    /* Retransfer grids: 5 temperature rows by 6 columns, column = 5 - speed. */
     for (cell = 0; cell < 30; cell++) {
         row = cell / 6;
-        col = cell % 6;
-        heat = row + col;
+        speed = 5 - cell % 6;
         iFrontColor[29 - cell] =
-            heat < 2 ? COLOR_COLD : color(bend(card, heat, row + (5 - back), correction));
+            color(card, row, speed, bend(card, row + speed, row + back, correction));
         iBackColor[29 - cell] =
-            heat < 2 ? COLOR_COLD : color(bend(card, row + (5 - front), heat, correction));
+            color(card, row, speed, bend(card, row + front, row + speed, correction));
     }
-    /* Card-fix grid: 6 temperature rows by 5 speed columns. */
     for (cell = 0; cell < 30; cell++) {
-        row = cell / 5;
-        col = cell % 5;
-        iCardFixColor[29 - cell] =
-            color(bend(card, temp + (5 - front), temp + (5 - back), row + (4 - col) + 1));
+        k = cell / 5 + (4 - cell % 5);
+        iCardFixColor[29 - cell] = ((204 - 204 * k / 9) << 16) | ((255 - 153 * k / 9) << 8) | 255;
     }
     return 7;
 }
