@@ -6,7 +6,7 @@ Module Profile
 	
 	
 	Declare Function GetPrivateProfileString Lib "kernel32"  Alias "GetPrivateProfileStringA"(ByVal lpApplicationName As String, ByVal lpKeyName As String, ByVal lpDefault As String, ByVal lpReturnedString As String, ByVal nSize As Integer, ByVal lpFileName As String) As Integer
-	Declare Function WritePrivateProfileString Lib "kernel32"  Alias "WritePrivateProfileStringA"(ByVal lpApplicationName As String, ByVal lpKeyName As String, ByVal lpString As String, ByVal lpFileName As String) As Integer
+	Declare Function WritePrivateProfileString Lib "kernel32"  Alias "WritePrivateProfileStringA"(ByVal lpApplicationName As String, ByVal lpKeyName As String, <System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.LPStr)> ByVal lpString As String, ByVal lpFileName As String) As Integer
 	
 	'°éÅyÅ@èÛë‘Åiï®óùÉvÉäÉìÉ^ÅjÅz
 	Private Const KSECTION_MEDIA As String = "MEDIASETTING"
@@ -433,7 +433,7 @@ GetProfile_PrinterNameExit:
 		Next 
 		
 		sReturnStr = Space(lStrLen + 1)
-		lReturn = GetPrivateProfileString(KSECTION_ADMIN, KSTR_USER_TAB, KDEF_USER_TAB, sReturnStr, lStrLen, sIniFile)
+		lReturn = GetPrivateProfileString(KSECTION_ADMIN, KSTR_USER_TAB, KDEF_USER_TAB, sReturnStr, lStrLen + 1, sIniFile)
 		sTab = Left(sReturnStr, InStr(1, sReturnStr, vbNullChar, CompareMethod.Text) - 1)
 		' To improve read error, when the null character was not found.
 		For wcnt = 1 To lStrLen

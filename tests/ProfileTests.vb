@@ -25,6 +25,13 @@ Public Class ProfileTests
         Define.gcDirectIP(2, 16) = 16
         Profile.PutProfile_IPTable()
 
+        ' A shorter table deletes the keys past its end.
+        Define.gcDirectIP(1, 16) = 4
+        Profile.PutProfile_IPTable()
+        Define.gcDirectIP(1, 16) = 0
+        Profile.PutProfile_IPTable()
+        Assert.DoesNotContain("IPTABLE2", IO.File.ReadAllText(Define.gsIniFileName.Replace("\", "/")))
+
         Profile.GetProfile_IPTable()
         ' Rows are packed: the IPv6 entry of row 2 comes back in row 1.
         Assert.Equal(4, CInt(Define.gcDirectIP(0, 16)))
@@ -51,12 +58,20 @@ Public Class ProfileTests
         Define.giUserTab(0) = 1
         Define.giUserTab(2) = 1
         Define.giUserTab(10) = 1
+        Define.giUserTab(12) = 1
         Profile.PutProfile_UserTab()
-        Assert.Contains("USERTAB=02A", IO.File.ReadAllText(Define.gsIniFileName.Replace("\", "/")))
+        Assert.Contains("USERTAB=02AC", IO.File.ReadAllText(Define.gsIniFileName.Replace("\", "/")))
 
         For i As Integer = 0 To 12 : Define.giUserTab(i) = 0 : Next
         Profile.GetProfile_UserTab()
-        Assert.Equal(New Integer() {1, 0, 1, 0, 0, 0, 0, 0, 0, 0, 1, 0, 0}, Define.giUserTab.Take(13).ToArray())
+        Assert.Equal(New Integer() {1, 0, 1, 0, 0, 0, 0, 0, 0, 0, 1, 0, 1}, Define.giUserTab.Take(13).ToArray())
+
+        ' All thirteen tabs fill the whole value and each reads back.
+        For i As Integer = 0 To 12 : Define.giUserTab(i) = 1 : Next
+        Profile.PutProfile_UserTab()
+        For i As Integer = 0 To 12 : Define.giUserTab(i) = 0 : Next
+        Profile.GetProfile_UserTab()
+        Assert.Equal(13, Define.giUserTab.Take(13).Sum())
 
         For i As Integer = 0 To 12 : Define.giUserTab(i) = 0 : Next
         Profile.PutProfile_UserTab()
