@@ -25,13 +25,15 @@ Public Class ProfileTests
         Define.gcDirectIP(2, 16) = 16
         Profile.PutProfile_IPTable()
 
-        ' A shorter table deletes the keys past its end.
+        ' A shorter table deletes every key past its end.
         Define.gcDirectIP(1, 16) = 4
         Profile.PutProfile_IPTable()
         Define.gcDirectIP(1, 16) = 0
+        Define.gcDirectIP(2, 16) = 0
         Profile.PutProfile_IPTable()
         Assert.DoesNotContain("IPTABLE2", IO.File.ReadAllText(Define.gsIniFileName.Replace("\", "/")))
-
+        Define.gcDirectIP(2, 16) = 16
+        Profile.PutProfile_IPTable()
         Profile.GetProfile_IPTable()
         ' Rows are packed: the IPv6 entry of row 2 comes back in row 1.
         Assert.Equal(4, CInt(Define.gcDirectIP(0, 16)))
