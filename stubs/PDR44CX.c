@@ -31,7 +31,10 @@
  * says what the item is. Setting 1 is the name key and setting 31 the security_lock key; a write
  * to setting 50 or 54 (Common.PutNetworkCounter) goes to the free counter (status 30) and the
  * error card counter (status 35) that Common.GetNetworkCounter reads back. Any other setting
- * written is stored as its own line (setting 10: the clock sent by PutSyncTime).
+ * written is stored as its own line (setting 10: the clock sent by PutSyncTime); a write that
+ * holds setting 31 is refused, as only Px_SecurityLock changes the lock.
+ * Defaults on first use: NETPRN1 at 127.0.0.2 and ::1 (so the IPv6 search finds it too) with a
+ * laminator and two queued jobs, and NETPRN2 at 127.0.0.3 without; both answer and are listed.
  *
  * Calls: P_Connect gives a handle (an index, never a pointer) for one address, as a UDP socket
  * would, whether or not anything answers there; U_Set1stPrinterInfo/U_SetNextPrinterInfo and
@@ -39,7 +42,8 @@
  * calls send it with a sequence number, and P_CheckReply returns the printer's reply with that
  * number: entries of item id, length (data code and data), data code (the number of data bytes)
  * and data, as Common.vb parses them. A printer's own refusal comes back as -1 with the sense
- * code in piErrorCode (0x052400: an item it does not have), which CXError turns into its message.
+ * code in piErrorCode (0x052400: an item it does not have), which CXError turns into its message;
+ * when nothing answers, P_CheckReply waits out its iTimer and returns -5.
  * P_RefreshPrinterList lists the answering, listed printers of the family asked for (bIPv6) in
  * define.vb's typPRINTERLIST layout.
  */
