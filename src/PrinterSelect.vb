@@ -113,7 +113,7 @@ Module PrinterSelect
                 MainForm.Label7_3.Item(0).Enabled = False
                 MainForm.Label7_3.Item(1).Enabled = False
                 MainForm.Label7_3.Item(2).Enabled = False
-                MainForm.Text7.Item(0).BackColor = System.Drawing.ColorTranslator.FromOle(-2147483643)
+                MainForm.Text7.Item(0).BackColor = System.Drawing.SystemColors.Window
                 PrinterSelect_DHCPv4_Click(0)
                 MainForm.Label7_3.Item(5).Enabled = True
                 MainForm.Label7_3.Item(6).Enabled = True
@@ -146,7 +146,7 @@ Module PrinterSelect
                 MainForm.Label7_3.Item(0).Enabled = True
                 MainForm.Label7_3.Item(1).Enabled = True
                 MainForm.Label7_3.Item(2).Enabled = True
-                MainForm.Text7.Item(0).BackColor = System.Drawing.ColorTranslator.FromOle(-2147483643)
+                MainForm.Text7.Item(0).BackColor = System.Drawing.SystemColors.Window
                 ' The address boxes are editable only when iDHCP is non-zero.
                 PrinterSelect_DHCPv4_Click(gtInfo.iDHCP)
                 MainForm.Label7_3.Item(5).Enabled = False
@@ -154,7 +154,7 @@ Module PrinterSelect
 
                 ' コンボボックス項目を有効にする
                 MainForm.Combo7_2.Enabled = True
-                MainForm.Combo7_2.BackColor = System.Drawing.ColorTranslator.FromOle(-2147483643)
+                MainForm.Combo7_2.BackColor = System.Drawing.SystemColors.Window
                 MainForm.Option7_3.Item(0).Enabled = True
                 MainForm.Option7_3.Item(1).Enabled = True
                 MainForm.Option7_4.Item(0).Enabled = True
@@ -775,9 +775,9 @@ Module PrinterSelect
             MainForm.Text7.Item(1).Enabled = True
             MainForm.Text7.Item(2).Enabled = True
             MainForm.Text7.Item(3).Enabled = True
-            MainForm.Text7.Item(1).BackColor = System.Drawing.ColorTranslator.FromOle(-2147483643)
-            MainForm.Text7.Item(2).BackColor = System.Drawing.ColorTranslator.FromOle(-2147483643)
-            MainForm.Text7.Item(3).BackColor = System.Drawing.ColorTranslator.FromOle(-2147483643)
+            MainForm.Text7.Item(1).BackColor = System.Drawing.SystemColors.Window
+            MainForm.Text7.Item(2).BackColor = System.Drawing.SystemColors.Window
+            MainForm.Text7.Item(3).BackColor = System.Drawing.SystemColors.Window
         End If
 
     End Sub

@@ -88,7 +88,7 @@ Module SecurityLock_Set
 					MainForm.Opt9(1).Checked = True
 					MainForm.Opt9(2).Checked = False
 					MainForm.Opt9(3).Checked = False
-                    MainForm.Text9_2(0).BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+                    MainForm.Text9_2(0).BackColor = System.Drawing.SystemColors.Window
 					MainForm.Text9_2(0).Enabled = True
 					MainForm.Text9_2(0).Text = ""
                     MainForm.Text9_2(1).BackColor = System.Drawing.ColorTranslator.FromOle(&HFFFFC0)
@@ -230,16 +230,16 @@ Module SecurityLock_Set
 				
 		ElseIf MainForm.Opt9(2).Checked = True Then 'パスワード変更
                 ' A password change needs the new password twice, so both fields open.
-                MainForm.Text9_2(0).BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+                MainForm.Text9_2(0).BackColor = System.Drawing.SystemColors.Window
 				MainForm.Text9_2(0).Enabled = True
 				MainForm.Text9_2(0).Text = ""
-                MainForm.Text9_2(1).BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+                MainForm.Text9_2(1).BackColor = System.Drawing.SystemColors.Window
 				MainForm.Text9_2(1).Enabled = True
 				MainForm.Text9_2(1).Text = ""
 				
 		Else '施錠・改造開始
                 ' Lock and Opt9(3) take a single password.
-                MainForm.Text9_2(0).BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+                MainForm.Text9_2(0).BackColor = System.Drawing.SystemColors.Window
 				MainForm.Text9_2(0).Enabled = True
 				MainForm.Text9_2(0).Text = ""
                 MainForm.Text9_2(1).BackColor = System.Drawing.ColorTranslator.FromOle(&HFFFFC0)
