@@ -68,10 +68,11 @@
  *             3 cleaning, 4 error), 59 security lock, 60/61 preheat time front/back 0-5 (255 not
  *             offered), 62 back cooling (0 off, 1 on, 255 not offered)
  *         42: 6 ISO mode, 7 JIS mode (0 Lo-Co, 1 Hi-Co), 11 media guard retries 0-3
- *         44: 6 laminate mode, 7/8/9 top film type, stop position (7 + -7..7) and heat roller
- *             temperature (90 + 5 * n degrees), 10 speed (3.0 + 0.5 * n mm/s), 11 film cassettes
- *             (0 none, 1 top, 2 bottom, 3 both), 12 cooling time index, 13 heat roller control,
- *             18/19/20 bottom film type, stop position, heat roller temperature
+ *         44: 6 laminate mode (0 laminate, 1 pass through), 7/8/9 top film type (0 patch,
+ *             1 overlay), stop position (7 + -7..7) and heat roller temperature (90 + 5 * n
+ *             degrees), 10 speed (3.0 + 0.5 * n mm/s), 11 film cassettes (0 none, 1 top,
+ *             2 bottom, 3 both), 12 cooling time index, 13 heat roller control, 18/19/20 bottom
+ *             film type, stop position, heat roller temperature
  *         45: 6-9 IPv4 address, 10-13 mask, 14-17 gateway, 18 session timeout (0 none, 1-4: 10,
  *             20, 30, 60 minutes), 19 DHCP, 20 host interface (0 wired, 1 Wi-Fi), 21-30 printer
  *             name (space padded), 31/32 IPsec mode/type, 33 IPv6 prefix length, 34 IPv6 (0 on,
@@ -407,15 +408,15 @@ static void default_printer(struct printer *p, int n)
     d[11] = 1;                          /* media guard retries */
 
     d = mode_page(p, 44, 28);
-    d[6] = 1;                           /* laminate mode: on */
-    d[7] = 0;                           /* top film type */
+    d[6] = 0;                           /* laminate mode: laminate */
+    d[7] = 0;                           /* top film type: patch */
     d[8] = 7;                           /* top film stop position: 7 + 0 */
     d[9] = 12;                          /* top heat roller: 150 degrees */
     d[10] = 4;                          /* speed: 5.0 mm/s */
     d[11] = 3;                          /* film cassettes: top and bottom */
     d[12] = 3;                          /* cooling time: 10 seconds */
-    d[13] = 1;                          /* heat roller control */
-    d[18] = 0;                          /* bottom film type */
+    d[13] = 1;                          /* heat roller control: on */
+    d[18] = 0;                          /* bottom film type: patch */
     d[19] = 7;                          /* bottom film stop position: 7 + 0 */
     d[20] = 12;                         /* bottom heat roller: 150 degrees */
 
