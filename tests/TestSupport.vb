@@ -46,6 +46,8 @@ Friend Module TestSupport
             StatusMonitor.My.MyProject.Forms.MainForm = Nothing
         End If
         StatusMonitor.My.MyProject.Forms.TaskbarIcon = Nothing
+        ' The initialisation walks the scan table as declared, which a scan has shrunk.
+        ReDim Define.gtScanPrinter(Define.MAX_DEVICE)
     End Sub
 
     Private Sub WriteState(ByVal sName As String, ByVal sText As String)
