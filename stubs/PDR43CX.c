@@ -88,7 +88,8 @@
  *         161 (0xA1) clock sent by PutSyncTime: year - 1900, month - 1, day - 1, hour, minute,
  *             second, 0, 0
  *         128-132 IPsec downloads (DownLoadData): 128 pre-shared key, 129 certificate, 130 private
- *             key, 131 key password, 132 authority certificate
+ *             key, 131 key password, 132 authority certificate; a write in download mode
+ *             replaces the page's bytes
  */
 #define _GNU_SOURCE
 #include <dlfcn.h>
@@ -852,7 +853,9 @@ int CXCMD_WriteBuffer(int iSlot, int iSCSI, int iMode, int iBufferID, unsigned c
         return ERR_NO_PRINTER;
     if (iOffset < 0 || iLength < 0)
         return ERR_PARAMETER;
-    if ((b = get_blob(p, BUFFER, iBufferID)) == NULL || !grow_blob(b, iOffset + iLength))
+    if ((b = get_blob(p, BUFFER, iBufferID)) != NULL && p->download_mode)
+        b->len = 0;                     /* a download replaces what the page held */
+    if (b == NULL || !grow_blob(b, iOffset + iLength))
         return ERR_INVALID_FIELD;
     memcpy(b->data + iOffset, pcBuffer, iLength);
     write_state();
