@@ -4630,8 +4630,8 @@ EndLoop:
         Next ix1
 
         ' Check whether encouterd more than 2 gaps or exist gaps.
-        If (gapPosition = 0) And (ix1 < 7) Then
-            ' Without a gap, all eight groups must be present.
+        If ((gapPosition = 0) And (ix1 < 7)) Or (ix1 > 7) Then
+            ' Without a gap, all eight groups must be present; more than eight never fit.
             StringToIPv6 = -1
             GoTo Exit_Sub
         End If
