@@ -1697,7 +1697,9 @@ ERR_Renamed:
             bShowIPhead = False
 
             ' iResult is reused as the address length, 16 bytes for IPv6 or 4 for IPv4. A stored
-            ' direct address is listed only when the length in its column 16 matches.
+            ' direct address is listed only when the length in its column 16 matches the family
+            ' searched, also when no network printer answered the search.
+            gbIPv6 = CBool(giScanIPv6)
             If (gbIPv6) Then
                 iResult = 16
             Else
