@@ -221,16 +221,16 @@ static const struct item_info {
     { SETTING, 175, 0, "LCD font: 00 system, 01 external" },
     { SETTING, 198, 0, "cleaning picture after this many hundred cleanings (00 never)" },
     { SETTING, 199, 0, "antenna offset: 50 - -2..2" },
-    { SETTING, 200, 0, "laminate mode: 00 off, 01 on" },
+    { SETTING, 200, 0, "laminate mode: 00 laminate, 01 pass through" },
     { SETTING, 201, 0, "top film stop position: 07 + -7..7" },
     { SETTING, 202, 0, "top heat roller temperature: 90 + 5 * n degrees" },
     { SETTING, 203, 0, "laminating speed: 3.0 + 0.5 * n mm/s" },
-    { SETTING, 204, 0, "top film type 0/1" },
+    { SETTING, 204, 0, "top film type: 00 patch, 01 overlay" },
     { SETTING, 205, 0, "cooling time 0-6" },
     { SETTING, 206, 0, "bottom film stop position: 07 + -7..7" },
     { SETTING, 207, 0, "bottom heat roller temperature: 90 + 5 * n degrees" },
     { SETTING, 208, 0, "film cassettes: 00 none, 01 top, 02 bottom, 03 both" },
-    { SETTING, 209, 0, "bottom film type 0/1" },
+    { SETTING, 209, 0, "bottom film type: 00 patch, 01 overlay" },
     { SETTING, 210, 0, "heat roller control 0/1" },
     { PROPERTY, 3, 0, "MAC address" },
     { PROPERTY, 30, 1, "printer firmware version" },
@@ -419,7 +419,7 @@ static void default_items(struct printer *p, int n)
     set_byte(p, SETTING, 199, 50);              /* antenna offset 0 */
 
     /* laminator settings */
-    set_byte(p, SETTING, 200, lami);
+    set_byte(p, SETTING, 200, 0);               /* laminate */
     set_byte(p, SETTING, 201, 7);
     set_byte(p, SETTING, 202, 12);              /* 150 degrees */
     set_byte(p, SETTING, 203, 4);               /* 5.0 mm/s */
