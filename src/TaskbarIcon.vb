@@ -41,6 +41,8 @@ Public NotInheritable Class TaskbarIcon
 		
 		' Set up how the form should be displayed. 
 		notifyIcon1 = New NotifyIcon(components)
+		' Mono's NotifyIcon(IContainer) does not join the container, so Dispose would miss the icon.
+		components.Add(notifyIcon1)
 		' The Icon property sets the icon that will appear 
 		' in the systray for this application. 
 		
