@@ -21,10 +21,11 @@ Friend Module TestSupport
     ''' <summary>
     ''' Starts the program on fresh state: the given text replaces a stand-in's state file (Nothing
     ''' removes it, so the stand-in writes its defaults), the INI is removed unless kept, then
-    ''' MainForm is created and shown, which runs the program's initialisation and load.
+    ''' MainForm is created and shown, which runs the program's initialisation and load (with a
+    ''' command line switch when one is given).
     ''' </summary>
     Public Function StartProgram(Optional ByVal sUsbState As String = Nothing, Optional ByVal sNetState As String = Nothing,
-                                 Optional ByVal bKeepIni As Boolean = False) As MainForm
+                                 Optional ByVal bKeepIni As Boolean = False, Optional ByVal iSwitch As Integer = 0) As MainForm
         StopProgram()
         Environment.CurrentDirectory = Folder
         WriteState("PDR43CX.state.txt", sUsbState)
@@ -34,6 +35,8 @@ Friend Module TestSupport
         Replies.Clear()
         StartCloser()
         Dim frm As MainForm = StatusMonitor.My.MyProject.Forms.MainForm
+        ' The command line switch the initialisation would have read: 1 for -s, 2 for -i.
+        If iSwitch <> 0 Then Define.giCmdLineArg = iSwitch
         frm.Show()
         Application.DoEvents()
         Return frm
