@@ -92,7 +92,6 @@
  *             replaces the page's bytes
  */
 #define _GNU_SOURCE
-#include <dlfcn.h>
 #include <stddef.h>
 #include <stdio.h>
 #include <stdlib.h>
@@ -102,20 +101,13 @@
 #define ERR_PARAMETER       (-150994945)    /* 09000001: invalid parameter */
 #define ERR_NO_PRINTER      (-150994946)    /* 09000002: printer not found; also ends a scan */
 #define ERR_FILE_READ       (-150994948)    /* 09000004: file could not be read */
-#define ERR_INVALID_FIELD   (-17114112)     /* 01052400: command not correct */
-#define ERR_KEY_ALREADY_SET (-17113344)     /* 01052100: a security key is already set */
-#define ERR_KEY_MISMATCH    (-17113600)     /* 01052200: does not match the security key */
-#define ERR_KEY_NOT_SET     (-17113856)     /* 01052300: no security key is set */
 
 /* SecurityLock commands, as SecurityLock_Set sends them. */
-#define LOCK_SET_PASSWORD    32
-#define LOCK_DELETE_PASSWORD 33
-#define LOCK_UNLOCK          34
-#define LOCK_LOCK            35
 
 #define MAX_PRINTERS 10
 #define MAX_BLOBS    40
 #define STATE_NAME   "PDR43CX.state.txt"
+#include "printer_state.h"
 
 enum blob_kind { INQUIRY, MODE_PAGE, LOG_PAGE, BUFFER };
 static const char *const blob_names[] = { "inquiry", "mode_page_", "log_page_", "buffer_" };
@@ -199,23 +191,6 @@ static const struct select_field {
 #define NSELECT (sizeof(select_fields) / sizeof(select_fields[0]))
 
 /* ------------------------------------------------------------------ state file */
-
-static const char *state_path(void)
-{
-    static char path[4096];
-    Dl_info info;
-    const char *slash;
-
-    if (path[0] == '\0') {
-        if (dladdr((void *)state_path, &info) != 0 && info.dli_fname != NULL &&
-            (slash = strrchr(info.dli_fname, '/')) != NULL)
-            snprintf(path, sizeof(path), "%.*s/%s", (int)(slash - info.dli_fname),
-                     info.dli_fname, STATE_NAME);
-        else
-            snprintf(path, sizeof(path), "%s", STATE_NAME);
-    }
-    return path;
-}
 
 static struct blob *find_blob(struct printer *p, int kind, int id)
 {
@@ -494,44 +469,15 @@ static int parse_blob_key(const char *key, int *kind, int *id)
 }
 
 /* Reads hex byte pairs from text into b, replacing what it held. */
-static void parse_hex(struct blob *b, const char *text)
+static void parse_blob(struct blob *b, const char *text)
 {
-    int hi = -1, v, len = 0;
     unsigned char *data = malloc(strlen(text) / 2 + 1);
 
     if (data == NULL)
         return;
-    for (; *text; text++) {
-        if (*text >= '0' && *text <= '9')
-            v = *text - '0';
-        else if (*text >= 'a' && *text <= 'f')
-            v = *text - 'a' + 10;
-        else if (*text >= 'A' && *text <= 'F')
-            v = *text - 'A' + 10;
-        else
-            continue;
-        if (hi < 0)
-            hi = v;
-        else {
-            data[len++] = hi * 16 + v;
-            hi = -1;
-        }
-    }
     free(b->data);
+    b->len = parse_hex(text, data, strlen(text) / 2 + 1);
     b->data = data;
-    b->len = len;
-}
-
-static char *trim(char *s)
-{
-    char *e;
-
-    while (*s == ' ' || *s == '\t')
-        s++;
-    e = s + strlen(s);
-    while (e > s && (e[-1] == ' ' || e[-1] == '\t' || e[-1] == '\r' || e[-1] == '\n'))
-        *--e = '\0';
-    return s;
 }
 
 static void write_state(void);
@@ -609,7 +555,7 @@ static void read_state(void)
         }
         if (parse_blob_key(key, &kind, &id) && (b = get_blob(p, kind, id)) != NULL) {
             defaults_len = b->len;
-            parse_hex(b, value);
+            parse_blob(b, value);
             grow_blob(b, defaults_len);
             seen[n][NSCALARS + (b - p->blobs)] = 1;
         }
@@ -927,14 +873,12 @@ int CXCMD_RezeroUnit(int iSlot, int iSCSI, int iAction)
     return 0;
 }
 
-/*
- * iCmd 32 sets the key (refused while one is set), 33 deletes it and 34 unlocks (both need the
- * key), 35 locks (needs a key to be set). The key is iLen bytes of pcPassword.
- */
+/* The lock as security_lock (printer_state.h) keeps it; the key is iLen bytes of pcPassword. */
 int CXCMD_SecurityLock(int iSlot, int iSCSI, int iCmd, unsigned char *pcPassword, int iLen)
 {
     struct printer *p = find_printer(iSlot, iSCSI);
     char given[sizeof(p->security_password)];
+    int rc;
 
     if (p == NULL)
         return ERR_NO_PRINTER;
@@ -943,32 +887,11 @@ int CXCMD_SecurityLock(int iSlot, int iSCSI, int iCmd, unsigned char *pcPassword
     memcpy(given, pcPassword, iLen);
     given[iLen] = '\0';
 
-    switch (iCmd) {
-    case LOCK_SET_PASSWORD:
-        if (p->security_password[0] != '\0')
-            return ERR_KEY_ALREADY_SET;
-        if (given[0] == '\0')
-            return ERR_PARAMETER;
-        snprintf(p->security_password, sizeof(p->security_password), "%s", given);
-        break;
-    case LOCK_DELETE_PASSWORD:
-    case LOCK_UNLOCK:
-        if (p->security_password[0] == '\0')
-            return ERR_KEY_NOT_SET;
-        if (strcmp(p->security_password, given) != 0)
-            return ERR_KEY_MISMATCH;
-        p->security_lock = 0;
-        if (iCmd == LOCK_DELETE_PASSWORD)
-            p->security_password[0] = '\0';
-        break;
-    case LOCK_LOCK:
-        if (p->security_password[0] == '\0')
-            return ERR_KEY_NOT_SET;
-        p->security_lock = 1;
-        break;
-    default:
-        return ERR_INVALID_FIELD;
-    }
+    if (iCmd == LOCK_SET_PASSWORD && given[0] == '\0')
+        return ERR_PARAMETER;
+    if ((rc = security_lock(iCmd, given, p->security_password, sizeof(p->security_password),
+                            &p->security_lock)) != 0)
+        return rc;
     write_state();
     return 0;
 }

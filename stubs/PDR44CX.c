@@ -49,7 +49,6 @@
  */
 #define _GNU_SOURCE
 #include <arpa/inet.h>
-#include <dlfcn.h>
 #include <stdio.h>
 #include <stdlib.h>
 #include <string.h>
@@ -65,21 +64,13 @@
 #define WSAENETUNREACH  10051           /* address outside what the stand-in simulates */
 #define SENSE_BAD_FIELD 0x052400        /* item the printer does not have or will not write */
 
-/* Px_SecurityLock results, from CXError's table, and its commands as SecurityLock_Set sends them. */
-#define ERR_INVALID_FIELD   (-17114112)     /* 01052400: command not correct */
-#define ERR_KEY_ALREADY_SET (-17113344)     /* 01052100: a security key is already set */
-#define ERR_KEY_MISMATCH    (-17113600)     /* 01052200: does not match the security key */
-#define ERR_KEY_NOT_SET     (-17113856)     /* 01052300: no security key is set */
-#define LOCK_SET_PASSWORD    32
-#define LOCK_DELETE_PASSWORD 33
-#define LOCK_UNLOCK          34
-#define LOCK_LOCK            35
 #define MAX_PASSWORD_BYTES   8              /* gcSecurityPwd(MAX_PASSWORD) holds 8 bytes */
 
 /* P_CheckReply data types. */
 enum reply_type { REPLY_STATUS = 1, REPLY_SETTING, REPLY_PROPERTY, REPLY_SET_VALUE, REPLY_QUEUE };
 
 #define STATE_NAME   "PDR44CX.state.txt"
+#include "printer_state.h"
 #define MAX_PRINTERS 16
 #define MAX_ITEMS    160
 #define MAX_DATA     254                /* the length byte counts the data code too */
@@ -453,59 +444,6 @@ static void default_items(struct printer *p, int n)
 }
 
 /* ------------------------------------------------------------------ state file */
-
-static const char *state_path(void)
-{
-    static char path[4096];
-    Dl_info info;
-    const char *slash;
-
-    if (path[0] == '\0') {
-        if (dladdr((void *)state_path, &info) != 0 && info.dli_fname != NULL &&
-            (slash = strrchr(info.dli_fname, '/')) != NULL)
-            snprintf(path, sizeof(path), "%.*s/%s", (int)(slash - info.dli_fname),
-                     info.dli_fname, STATE_NAME);
-        else
-            snprintf(path, sizeof(path), "%s", STATE_NAME);
-    }
-    return path;
-}
-
-static char *trim(char *s)
-{
-    char *e;
-
-    while (*s == ' ' || *s == '\t')
-        s++;
-    e = s + strlen(s);
-    while (e > s && (e[-1] == ' ' || e[-1] == '\t' || e[-1] == '\r' || e[-1] == '\n'))
-        *--e = '\0';
-    return s;
-}
-
-/* Hex byte pairs from text (other characters are skipped) into d; returns the count. */
-static int parse_hex(const char *text, unsigned char *d, int max)
-{
-    int hi = -1, v, len = 0;
-
-    for (; *text && len < max; text++) {
-        if (*text >= '0' && *text <= '9')
-            v = *text - '0';
-        else if (*text >= 'a' && *text <= 'f')
-            v = *text - 'a' + 10;
-        else if (*text >= 'A' && *text <= 'F')
-            v = *text - 'A' + 10;
-        else
-            continue;
-        if (hi < 0)
-            hi = v;
-        else {
-            d[len++] = hi * 16 + v;
-            hi = -1;
-        }
-    }
-    return len;
-}
 
 static void write_state(int count)
 {
@@ -1232,15 +1170,15 @@ int U_FreePrinterList(int *ptPrinterList)
 /* ------------------------------------------------------------------ security lock */
 
 /*
- * Security lock of the printer at the address (no handle). iCmd 32 sets the key (refused while
- * one is set), 33 deletes it and 34 unlocks (both need the key), 35 locks (needs a key to be
- * set). The key is iLen bytes of pbySecurityPwd, at most the 8 the program packs.
+ * Security lock of the printer at the address (no handle), as security_lock (printer_state.h)
+ * keeps it. The key is iLen bytes of pbySecurityPwd, at most the 8 the program packs.
  */
 int Px_SecurityLock(int bIPv6, const unsigned char *pbyIPAdr, int iCmd,
                     const unsigned char *pbySecurityPwd, int iLen)
 {
     char given[MAX_PASSWORD_BYTES + 1];
     struct printer *p;
+    int rc;
 
     if (pbyIPAdr == NULL)
         return ERR_INVALID_FIELD;
@@ -1255,30 +1193,9 @@ int Px_SecurityLock(int bIPv6, const unsigned char *pbyIPAdr, int iCmd,
         iLen = MAX_PASSWORD_BYTES;
     memset(given, 0, sizeof(given));
     memcpy(given, pbySecurityPwd, iLen);
-    switch (iCmd) {
-    case LOCK_SET_PASSWORD:
-        if (p->security_password[0] != '\0')
-            return ERR_KEY_ALREADY_SET;
-        snprintf(p->security_password, sizeof(p->security_password), "%s", given);
-        break;
-    case LOCK_DELETE_PASSWORD:
-    case LOCK_UNLOCK:
-        if (p->security_password[0] == '\0')
-            return ERR_KEY_NOT_SET;
-        if (strcmp(p->security_password, given) != 0)
-            return ERR_KEY_MISMATCH;
-        p->security_lock = 0;
-        if (iCmd == LOCK_DELETE_PASSWORD)
-            p->security_password[0] = '\0';
-        break;
-    case LOCK_LOCK:
-        if (p->security_password[0] == '\0')
-            return ERR_KEY_NOT_SET;
-        p->security_lock = 1;
-        break;
-    default:
-        return ERR_INVALID_FIELD;
-    }
+    if ((rc = security_lock(iCmd, given, p->security_password, sizeof(p->security_password),
+                            &p->security_lock)) != 0)
+        return rc;
     write_state(printer_count);
     return NET_OK;
 }
