@@ -17,7 +17,7 @@ Namespace Microsoft.VisualBasic.Compatibility.VB6
     End Module
 
     ''' <summary>The controls of a VB6 control array, by index; each raises the array's events.</summary>
-    Public MustInherit Class BaseControlArray(Of T As Control)
+    Public MustInherit Class BaseControlArray(Of T As Component)
         Inherits Component
         Implements ISupportInitialize
 
@@ -44,7 +44,7 @@ Namespace Microsoft.VisualBasic.Compatibility.VB6
 
         Public Sub SetIndex(ByVal o As T, ByVal Index As Short)
             mItems(Index) = o
-            AddHandler o.Click, Sub(s, e) OnClick(s, e)
+            GetType(T).GetEvent("Click").AddEventHandler(o, New EventHandler(AddressOf OnClick))
             HookEvents(o)
         End Sub
 
@@ -152,33 +152,10 @@ Namespace Microsoft.VisualBasic.Compatibility.VB6
         End Sub
     End Class
 
-    ''' <summary>Menu items are components, not controls, so this array keeps its own list.</summary>
     Public Class ToolStripMenuItemArray
-        Inherits Component
-        Implements ISupportInitialize
-        Private ReadOnly mItems As New Dictionary(Of Short, ToolStripMenuItem)
-        Public Event Click As EventHandler
+        Inherits BaseControlArray(Of ToolStripMenuItem)
         Public Sub New(ByVal Container As IContainer)
-            Container.Add(Me)
-        End Sub
-        Default Public ReadOnly Property Item(ByVal Index As Short) As ToolStripMenuItem
-            Get
-                Return mItems(Index)
-            End Get
-        End Property
-        Public Sub SetIndex(ByVal o As ToolStripMenuItem, ByVal Index As Short)
-            mItems(Index) = o
-            AddHandler o.Click, Sub(s, e) RaiseEvent Click(s, e)
-        End Sub
-        Public Function GetIndex(ByVal o As ToolStripMenuItem) As Short
-            For Each p As KeyValuePair(Of Short, ToolStripMenuItem) In mItems
-                If p.Value Is o Then Return p.Key
-            Next
-            Return -1
-        End Function
-        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
-        End Sub
-        Public Sub EndInit() Implements ISupportInitialize.EndInit
+            MyBase.New(Container)
         End Sub
     End Class
 
