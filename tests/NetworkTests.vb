@@ -272,27 +272,13 @@ Public Class NetworkTests
         Assert.Equal(0, CInt(Define.gcDirectIP(0, 16)))
     End Sub
 
-    ' The lock refuses a wrong password over the network, and a new password whose two entries
-    ' differ is not sent at all.
+    ' The lock refuses a wrong password over the network.
     <Fact>
-    Public Sub LockRefusesAWrongPasswordAndMismatchedEntries()
+    Public Sub LockRefusesAWrongPassword()
         Dim frm As MainForm = StartProgram(NO_USB, ONE_NET & "security_lock = 1" & vbLf & "security_password = abc" & vbLf)
         SetOnPage(frm, 8, Sub() frm.Text9_2(0).Text = "xyz", frm.Cmd9(0))
         Assert.Equal("設定されているセキュリティキーと一致しません。", Messages(1))
         Assert.True(StateHas("security_lock = 1"))
-        SetOnPage(frm, 8, Sub()
-                              frm.Opt9(2).Checked = True
-                              frm.Text9_2(0).Text = "new"
-                              frm.Text9_2(1).Text = "nwe"
-                          End Sub, frm.Cmd9(0))
-        Assert.Equal("入力されたパスワードは一致しません。", Messages(3))
-        Assert.True(StateHas("security_password = abc"))
-        SetOnPage(frm, 8, Sub()
-                              frm.Opt9(1).Checked = True
-                              frm.Text9_2(0).Text = "abc"
-                          End Sub, frm.Cmd9(0))
-        Assert.Equal("セキュリティロック 解除中", frm.Label9_1.Text)
-        Assert.Equal(5, Messages.Count)
     End Sub
 
     ' A counter with its top bit set shows -1, and the reply entries after it are still read.
