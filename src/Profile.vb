@@ -264,7 +264,7 @@ PutProfile_SettingPrinterExit:
 			If terr = 0 Then
 				' Skips the two-character type prefix ("4," or "6,") and takes the address text
 				' that follows.
-				sData = Mid(sReturnStr, 3, InStr(1, sReturnStr, vbNullChar, CompareMethod.Text) - 1)
+				sData = Mid(sReturnStr, 3, InStr(1, sReturnStr, vbNullChar, CompareMethod.Text) - 3)
 				If Left(sReturnStr, 2) = "4," Then
 					lRetCode = StringToIPv4(cData, sData, 255)
 					If lRetCode >= 0 Then

@@ -17,8 +17,8 @@ Public Class ProfileTests
         Define.gsIniFileName = NewIni()
         Define.gbAdmin = True
         Dim cV4() As Byte = {127, 0, 0, 5}
-        Dim cV6(15) As Byte
-        cV6(15) = 1
+        ' The longest IPv6 text: eight groups of four digits.
+        Dim cV6() As Byte = {&H12, &H34, &H56, &H78, &H9A, &HBC, &HDE, &HF1, &H12, &H34, &H56, &H78, &H9A, &HBC, &HDE, &HF1}
         For i As Integer = 0 To 3 : Define.gcDirectIP(0, i) = cV4(i) : Next
         Define.gcDirectIP(0, 16) = 4
         For i As Integer = 0 To 15 : Define.gcDirectIP(2, i) = cV6(i) : Next
@@ -39,7 +39,7 @@ Public Class ProfileTests
         Assert.Equal(4, CInt(Define.gcDirectIP(0, 16)))
         Assert.Equal(5, CInt(Define.gcDirectIP(0, 3)))
         Assert.Equal(16, CInt(Define.gcDirectIP(1, 16)))
-        Assert.Equal(1, CInt(Define.gcDirectIP(1, 15)))
+        Assert.Equal(&HF1, CInt(Define.gcDirectIP(1, 15)))
         Assert.Equal(0, CInt(Define.gcDirectIP(2, 16)))
 
         ' A user without administrator rights changes nothing in the file.
