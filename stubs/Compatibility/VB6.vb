@@ -23,9 +23,6 @@ Namespace Microsoft.VisualBasic.Compatibility.VB6
 
         Private ReadOnly mItems As New Dictionary(Of Short, T)
 
-        Public Sub New()
-        End Sub
-
         Public Sub New(ByVal Container As IContainer)
             Container.Add(Me)
         End Sub
@@ -33,12 +30,6 @@ Namespace Microsoft.VisualBasic.Compatibility.VB6
         Default Public ReadOnly Property Item(ByVal Index As Short) As T
             Get
                 Return mItems(Index)
-            End Get
-        End Property
-
-        Public ReadOnly Property Count() As Short
-            Get
-                Return CShort(mItems.Count)
             End Get
         End Property
 
@@ -119,12 +110,8 @@ Namespace Microsoft.VisualBasic.Compatibility.VB6
 
     Public Class CheckBoxArray
         Inherits BaseControlArray(Of CheckBox)
-        Public Event CheckStateChanged As EventHandler
         Public Sub New(ByVal Container As IContainer)
             MyBase.New(Container)
-        End Sub
-        Protected Overrides Sub HookEvents(ByVal o As CheckBox)
-            AddHandler o.CheckStateChanged, Sub(s, e) RaiseEvent CheckStateChanged(s, e)
         End Sub
     End Class
 
