@@ -31,9 +31,7 @@ Module IPv6_SetGet
         Dim strTemp As String
 
         If giPrtMax = 0 Then
-            IPv6SetForm.Text1(0).Text = ""
-            IPv6SetForm.Text1(4).Text = ""
-            IPv6SetForm.Text1(5).Text = ""
+            Call IPv6Set_Init_Draw()
             Exit Sub
         End If
 
@@ -125,9 +123,7 @@ Module IPv6_SetGet
         Dim strTemp As String
 
         If giPrtMax = 0 Then
-            IPv6GetForm.Label1(1).Text = ""
-            IPv6GetForm.Label1(2).Text = ""
-            IPv6GetForm.Label1(3).Text = ""
+            Call IPv6Get_Init_Draw()
             Exit Sub
         End If
 
