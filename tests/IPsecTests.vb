@@ -50,10 +50,8 @@ Public Class IPsecTests
 
     ' The bytes of a buffer page of the first simulated printer; Nothing when nothing was written.
     Private Shared Function Buffer(ByVal iPage As Integer) As Byte()
-        Dim sState As String = ReadState("PDR43CX.state.txt").Split({"[printer 1]"}, StringSplitOptions.None)(0)
-        Dim m As Text.RegularExpressions.Match = Text.RegularExpressions.Regex.Match(sState, "^buffer_" & iPage & " =(.*)$", Text.RegularExpressions.RegexOptions.Multiline)
-        If Not m.Success Then Return Nothing
-        Return m.Groups(1).Value.Split({" "c}, StringSplitOptions.RemoveEmptyEntries).Select(Function(s) Convert.ToByte(s, 16)).ToArray()
+        Dim aiPage() As Integer = UsbBytes("buffer_" & iPage)
+        Return If(aiPage Is Nothing, Nothing, aiPage.Select(Function(i) CByte(i)).ToArray())
     End Function
 
     ' Text after the two-byte length that IPSecSetting puts ahead of a converted file.

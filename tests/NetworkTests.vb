@@ -30,12 +30,10 @@ Public Class NetworkTests
         IO.File.WriteAllText(IO.Path.Combine(Folder, "StatusMonitor.ini"), sText)
     End Sub
 
-    ' One 2-second poll of Timer1: MainTimer1 adds 2 to its counter each tick and polls at 20.
+    ' One 2-second poll, with Timer1 itself stopped.
     Private Shared Sub Poll(ByVal frm As MainForm)
         frm.Timer1.Enabled = False
-        For i As Integer = 1 To 10
-            StatusMonitor.Main.MainTimer1()
-        Next
+        TestSupport.Poll()
     End Sub
 
     ' Closes with 「はい」 (the printer and the IP table go to the INI) and starts again on the

@@ -8,16 +8,6 @@ Imports Xunit
 ''' </summary>
 Public Class SettingPages2Tests
 
-    ' A key of the first simulated printer in the stand-in's state file.
-    Private Shared Function Value(ByVal sKey As String) As String
-        Dim sState As String = ReadState("PDR43CX.state.txt").Split({"[printer 1]"}, StringSplitOptions.None)(0)
-        Return Text.RegularExpressions.Regex.Match(sState, "^" & sKey & " =(.*)$", Text.RegularExpressions.RegexOptions.Multiline).Groups(1).Value.Trim()
-    End Function
-
-    Private Shared Function Bytes(ByVal sKey As String) As Integer()
-        Return Value(sKey).Split({" "c}, StringSplitOptions.RemoveEmptyEntries).Select(Function(s) Convert.ToInt32(s, 16)).ToArray()
-    End Function
-
     ' The program started again on the printer as the last run left it, opened on page iPage.
     Private Shared Function Restart(ByVal iPage As Integer) As MainForm
         Dim frm As MainForm = StartProgram(ReadState("PDR43CX.state.txt"))
@@ -43,7 +33,7 @@ Public Class SettingPages2Tests
         Answer(True)
         frm.Cmd8(0).PerformClick()
         ' Page 44: laminate mode, bottom film type and stop position, top temperature, speed.
-        Dim aiPage() As Integer = Bytes("mode_page_44")
+        Dim aiPage() As Integer = UsbBytes("mode_page_44")
         Assert.Equal({1, 1, 10, 16, 6}, {aiPage(6), aiPage(18), aiPage(19), aiPage(9), aiPage(10)})
 
         frm = Restart(6)
@@ -67,12 +57,12 @@ Public Class SettingPages2Tests
         frm.Text9_2(1).Text = "pw12"
         Answer(True)
         frm.Cmd9(0).PerformClick()
-        Assert.Equal("pw12", Value("security_password"))
+        Assert.Equal("pw12", UsbValue("security_password"))
         ' The page is drawn again from the printer, which offers locking now.
         Assert.True(frm.Opt9(0).Checked)
         Answer(True)
         frm.Cmd9(0).PerformClick()
-        Assert.Equal("1", Value("security_lock"))
+        Assert.Equal("1", UsbValue("security_lock"))
 
         frm = Restart(8)
         Answer(True)
@@ -82,8 +72,8 @@ Public Class SettingPages2Tests
         frm.Text9_2(0).Text = "pw12"
         Answer(True)
         frm.Cmd9(0).PerformClick()
-        Assert.Equal("0", Value("security_lock"))
-        Assert.Equal("pw12", Value("security_password"))
+        Assert.Equal("0", UsbValue("security_lock"))
+        Assert.Equal("pw12", UsbValue("security_password"))
         Assert.Equal("セキュリティロック 解除中", frm.Label9_1.Text)
         Assert.Equal({"プリンターの設定を表示します。", "プリンターの設定を変更します。"}, Messages)
     End Sub
@@ -99,19 +89,19 @@ Public Class SettingPages2Tests
         Answer(True)
         frm._Cmd6_4.PerformClick()
         ' Page 40: buzzer, LCD backlight, counter on the LCD; page 25: LCD font.
-        Dim aiPage() As Integer = Bytes("mode_page_40")
+        Dim aiPage() As Integer = UsbBytes("mode_page_40")
         Assert.Equal({1, 6, 4}, {aiPage(49), aiPage(55), aiPage(58)})
-        Assert.Equal(1, Bytes("mode_page_25")(9))
+        Assert.Equal(1, UsbBytes("mode_page_25")(9))
 
         ' One-sided, then two-sided standard pattern.
         Answer(True)
         frm.Cmd6(0).PerformClick()
-        Assert.Equal("7", Value("test_print"))
+        Assert.Equal("7", UsbValue("test_print"))
         frm.Opt6(1).Checked = True
         Answer(True)
         frm.Cmd6(0).PerformClick()
-        Assert.Equal("23", Value("test_print"))
-        Assert.Equal("2", Value("test_prints"))
+        Assert.Equal("23", UsbValue("test_print"))
+        Assert.Equal("2", UsbValue("test_prints"))
 
         ' 参照... leaves the chosen file in the text box; 開始, then yes to the restart.
         Dim sFile As String = IO.Path.Combine(IO.Path.GetTempPath(), "smfirm" & Guid.NewGuid().ToString("N") & ".prf")
@@ -119,10 +109,10 @@ Public Class SettingPages2Tests
         frm.Text6.Text = sFile
         Answer(True, True)
         frm.Cmd6(2).PerformClick()
-        Assert.Equal(sFile, Value("firmware_file"))
-        Assert.Equal("3000", Value("firmware_size"))
-        Assert.Equal("1", Value("restarts"))
-        Assert.Equal("31", Value("rezero_action"))
+        Assert.Equal(sFile, UsbValue("firmware_file"))
+        Assert.Equal("3000", UsbValue("firmware_size"))
+        Assert.Equal("1", UsbValue("restarts"))
+        Assert.Equal("31", UsbValue("rezero_action"))
 
         frm = Restart(9)
         frm._Opt6_3_0.Checked = True
@@ -186,14 +176,14 @@ Public Class SettingPages2Tests
         Answer(True)
         frm.Cmd7(0).PerformClick()
         ' Page 45: address, mask, session timeout, DHCP, name, IPsec mode, IPv6 off.
-        Dim aiPage() As Integer = Bytes("mode_page_45")
+        Dim aiPage() As Integer = UsbBytes("mode_page_45")
         Assert.Equal({127, 0, 0, 42, 255, 255, 255, 0}, aiPage.Skip(6).Take(8).ToArray())
         Assert.Equal({3, 1}, aiPage.Skip(18).Take(2).ToArray())
         Assert.Equal("CARDPRT   ", New String(aiPage.Skip(21).Take(10).Select(Function(i) ChrW(i)).ToArray()))
         Assert.Equal(1, aiPage(34))
-        Assert.Equal(0, Bytes("buffer_160")(0))
+        Assert.Equal(0, UsbBytes("buffer_160")(0))
         frm.Command7_3.PerformClick()
-        Assert.Equal(Date.Now.Year - 1900, Bytes("buffer_161")(0))
+        Assert.Equal(Date.Now.Year - 1900, UsbBytes("buffer_161")(0))
         Assert.Equal({"プリンターの設定を変更します。"}, Messages)
 
         frm = Restart(7)
@@ -228,7 +218,7 @@ Public Class SettingPages2Tests
         dlg.Text1(5).Text = "48"
         Answer(True)
         dlg.Cmd1(0).PerformClick()
-        Dim aiPage() As Integer = Bytes("mode_page_45")
+        Dim aiPage() As Integer = UsbBytes("mode_page_45")
         Assert.Equal(48, aiPage(33))
         Assert.Equal({&HFE, &H80, 0, 1}, {aiPage(35), aiPage(36), aiPage(49), aiPage(50)})
         Assert.Equal({&H20, 1, &HD, &HB8, 0, &H42}, {aiPage(51), aiPage(52), aiPage(53), aiPage(54), aiPage(65), aiPage(66)})
@@ -237,7 +227,7 @@ Public Class SettingPages2Tests
         Answer(True)
         dlg.Cmd1(0).PerformClick()
         Assert.Equal("入力したパラメーターに誤りがあります。確認してください。" & vbCr & "詳細：<IPv6 Address>2001:db8::4::2", Messages.Last())
-        Assert.Equal(aiPage, Bytes("mode_page_45"))
+        Assert.Equal(aiPage, UsbBytes("mode_page_45"))
         dlg.Close()
 
         dlg = OpenIPv6(Restart(0))
@@ -253,7 +243,7 @@ Public Class SettingPages2Tests
         frm.Text9_2(0).Text = "pw13"
         Answer(True)
         frm.Cmd9(0).PerformClick()
-        Assert.Equal("1", Value("security_lock"))
+        Assert.Equal("1", UsbValue("security_lock"))
         Assert.Equal("設定されているセキュリティキーと一致しません。", Messages.Last())
 
         ' Deleting the key needs the key too; setting a new one needs both entries alike.
@@ -261,14 +251,14 @@ Public Class SettingPages2Tests
         frm.Text9_2(0).Text = "pw1"
         Answer(True)
         frm.Cmd9(0).PerformClick()
-        Assert.Equal("pw12", Value("security_password"))
+        Assert.Equal("pw12", UsbValue("security_password"))
         frm.Opt9(2).Checked = True
         frm.Text9_2(0).Text = "new1"
         frm.Text9_2(1).Text = "new2"
         Answer(True)
         frm.Cmd9(0).PerformClick()
         Assert.Equal("入力されたパスワードは一致しません。", Messages.Last())
-        Assert.Equal("pw12", Value("security_password"))
+        Assert.Equal("pw12", UsbValue("security_password"))
         Assert.Equal(6, Messages.Count)
     End Sub
 
@@ -276,7 +266,7 @@ Public Class SettingPages2Tests
     Public Sub PrinterSelectRefusesABadAddressMaskOrGatewayWithItsMessage()
         Dim frm As MainForm = StartProgram()
         frm.SSTab1.SelectedIndex = 7
-        Dim aiPage() As Integer = Bytes("mode_page_45")
+        Dim aiPage() As Integer = UsbBytes("mode_page_45")
         frm.Option7_2(1).Checked = True
         For Each asCase As String() In {({"127.0.0.256", "255.0.0.0", "127.0.0.1", "<IP Address>127.0.0.256"}),
                                         ({"127.0.0.2", "255.0.0", "127.0.0.1", "<Sub Net Mask>255.0.0"}),
@@ -288,7 +278,7 @@ Public Class SettingPages2Tests
             frm.Cmd7(0).PerformClick()
             Assert.Equal("入力したパラメーターに誤りがあります。確認してください。" & vbCr & "詳細：" & asCase(3), Messages.Last())
         Next
-        Assert.Equal(aiPage, Bytes("mode_page_45"))
+        Assert.Equal(aiPage, UsbBytes("mode_page_45"))
         Assert.Equal(6, Messages.Count)
 
         ' A part may be 0 only when it is written as 0.

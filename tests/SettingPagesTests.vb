@@ -11,13 +11,6 @@ Public Class SettingPagesTests
     Private Const USB As String = "PDR43CX.state.txt"
     Private Const LIME As Integer = &HFF00, CYAN As Integer = &HFFFF00, RED As Integer = &HFF
 
-    ' The bytes of mode page P of the first printer in the USB stand-in's state.
-    Private Shared Function ModePage(ByVal iPage As Integer) As Integer()
-        Dim sKey As String = "mode_page_" & iPage & " ="
-        Dim sLine As String = ReadState(USB).Split(ControlChars.Lf).First(Function(s) s.StartsWith(sKey))
-        Return sLine.Substring(sKey.Length).Split({" "c}, StringSplitOptions.RemoveEmptyEntries).Select(Function(h) Convert.ToInt32(h, 16)).ToArray()
-    End Function
-
     ' The state text with one byte of the first printer's byte string changed.
     Private Shared Function WithByte(ByVal sState As String, ByVal sKey As String, ByVal iOffset As Integer, ByVal iValue As Integer) As String
         Dim iStart As Integer = sState.IndexOf(sKey & " =") + sKey.Length + 2
@@ -53,8 +46,8 @@ Public Class SettingPagesTests
         ScrollTo(frm, "HScroll1_Scroll", frm.HScroll1(3), 5)     ' YMC density +2
         Answer(True)
         frm._Cmd1_0.PerformClick()
-        Assert.Equal({5, 5}, {ModePage(40)(50), ModePage(40)(54)})
-        Assert.Equal(1, ModePage(24)(6))
+        Assert.Equal({5, 5}, {UsbBytes("mode_page_" & 40)(50), UsbBytes("mode_page_" & 40)(54)})
+        Assert.Equal(1, UsbBytes("mode_page_" & 24)(6))
 
         frm = ShowAfterRestart(1, Function(f) f._Cmd1_1)
         Assert.Equal(5, frm.Combo1_1.SelectedIndex)
@@ -74,8 +67,8 @@ Public Class SettingPagesTests
         frm._HScroll2_3.Value = 4                                           ' back overcoat 4
         Answer(True)
         frm._Cmd2_0.PerformClick()
-        Assert.Equal({3, 5, 1}, ModePage(40).Skip(37).Take(3).ToArray())
-        Assert.Equal({10, 4}, ModePage(24).Skip(10).Take(2).ToArray())
+        Assert.Equal({3, 5, 1}, UsbBytes("mode_page_" & 40).Skip(37).Take(3).ToArray())
+        Assert.Equal({10, 4}, UsbBytes("mode_page_" & 24).Skip(10).Take(2).ToArray())
 
         frm = ShowAfterRestart(2, Function(f) f._Cmd2_1)
         Assert.Equal("*", frm.Label2_3(18).Text)
@@ -94,7 +87,7 @@ Public Class SettingPagesTests
         Raise(frm, "Label3_1_Click", frm.Label3_1(9), EventArgs.Empty)     ' temperature 1, speed 4
         Answer(True)
         frm._Cmd3_0.PerformClick()
-        Assert.Equal({1, 4}, ModePage(40).Skip(40).Take(2).ToArray())
+        Assert.Equal({1, 4}, UsbBytes("mode_page_" & 40).Skip(40).Take(2).ToArray())
 
         frm = ShowAfterRestart(3, Function(f) f._Cmd3_1)
         Assert.Equal("*", frm.Label3_1(9).Text)
@@ -109,8 +102,8 @@ Public Class SettingPagesTests
         frm.Combo4(2).SelectedIndex = 1                         ' thin cards
         Answer(True)
         frm._Cmd4_0.PerformClick()
-        Assert.Equal(2, ModePage(24)(12))
-        Assert.Equal(2, ModePage(40)(26))
+        Assert.Equal(2, UsbBytes("mode_page_" & 24)(12))
+        Assert.Equal(2, UsbBytes("mode_page_" & 40)(26))
 
         frm = ShowAfterRestart(4, Function(f) f._Cmd4_1)
         Assert.Equal(2, frm.Combo4(0).SelectedIndex)
@@ -154,7 +147,7 @@ Public Class SettingPagesTests
             Answer(True)
             frm._Cmd1_0.PerformClick()
         End Using
-        Assert.Equal(1, ModePage(24)(6))
+        Assert.Equal(1, UsbBytes("mode_page_" & 24)(6))
     End Sub
 
     ' Runs the action once the wait dialog is up (from inside its modal loop); a dialog still up
@@ -197,7 +190,7 @@ Public Class SettingPagesTests
             Assert.Equal(0, Common.PutModeSelect(iPage))
         Next
         For i As Integer = 0 To fields.GetUpperBound(0)
-            Assert.True(CInt(fields(i, 3)) = ModePage(CInt(fields(i, 0)))(CInt(fields(i, 1))), CStr(fields(i, 2)) & " sent")
+            Assert.True(CInt(fields(i, 3)) = UsbBytes("mode_page_" & CInt(fields(i, 0)))(CInt(fields(i, 1))), CStr(fields(i, 2)) & " sent")
             SetInfo(CStr(fields(i, 2)), 99)
         Next
         For Each iPage As Integer In {40, 24, 42}
@@ -261,10 +254,10 @@ Public Class SettingPagesTests
 
         Answer(True)
         frm._Cmd1_0.PerformClick()
-        Assert.Equal(6, ModePage(40)(45))
-        Assert.Equal(3, ModePage(42)(11))
-        Assert.Equal({9, 52}, {ModePage(24)(14), ModePage(24)(16)})
-        Assert.Equal(3, ModePage(40)(48))
+        Assert.Equal(6, UsbBytes("mode_page_" & 40)(45))
+        Assert.Equal(3, UsbBytes("mode_page_" & 42)(11))
+        Assert.Equal({9, 52}, {UsbBytes("mode_page_" & 24)(14), UsbBytes("mode_page_" & 24)(16)})
+        Assert.Equal(3, UsbBytes("mode_page_" & 40)(48))
     End Sub
 
     <Fact>
@@ -274,7 +267,7 @@ Public Class SettingPagesTests
         frm.Opt3_1.PerformClick()
         Answer(True)
         frm._Cmd3_0.PerformClick()
-        Assert.Equal({10, 4}, ModePage(40).Skip(40).Take(2).ToArray())
+        Assert.Equal({10, 4}, UsbBytes("mode_page_" & 40).Skip(40).Take(2).ToArray())
 
         frm = StartProgram(WithByte(ReadState(USB), "mode_page_40", 40, 6))
         frm.SSTab1.SelectedIndex = 3
@@ -291,7 +284,7 @@ Public Class SettingPagesTests
         frm.Combo4(1).SelectedIndex = 1                         ' standard 750
         Answer(True)
         frm._Cmd4_0.PerformClick()
-        Assert.Equal(2, ModePage(40)(24))
+        Assert.Equal(2, UsbBytes("mode_page_" & 40)(24))
 
         frm = StartProgram(WithByte(ReadState(USB), "inquiry", 87, 1))
         frm.SSTab1.SelectedIndex = 4

@@ -67,6 +67,28 @@ Friend Module TestSupport
         Return IO.File.ReadAllText(IO.Path.Combine(Folder, sName))
     End Function
 
+    ''' <summary>A key of the first printer in the USB stand-in's state file; Nothing where it has none.</summary>
+    Public Function UsbValue(ByVal sKey As String) As String
+        Dim sState As String = ReadState("PDR43CX.state.txt").Split({"[printer 1]"}, StringSplitOptions.None)(0)
+        Dim m As Text.RegularExpressions.Match = Text.RegularExpressions.Regex.Match(sState, "^" & sKey & " =(.*)$", Text.RegularExpressions.RegexOptions.Multiline)
+        Return If(m.Success, m.Groups(1).Value.Trim(), Nothing)
+    End Function
+
+    ''' <summary>The hex bytes of such a key; Nothing where it has none.</summary>
+    Public Function UsbBytes(ByVal sKey As String) As Integer()
+        Dim sValue As String = UsbValue(sKey)
+        If sValue Is Nothing Then Return Nothing
+        Return sValue.Split({" "c}, StringSplitOptions.RemoveEmptyEntries).Select(Function(h) Convert.ToInt32(h, 16)).ToArray()
+    End Function
+
+    ''' <summary>Runs Timer1's ticks up to and including the next 2-second poll (MainTimer1 adds 2 to its
+    ''' counter each tick and polls at 20).</summary>
+    Public Sub Poll()
+        For i As Integer = 1 To 10
+            Main.MainTimer1()
+        Next
+    End Sub
+
     ''' <summary>The next message boxes are answered in this order; past the list they are accepted.</summary>
     Public Sub Answer(ByVal ParamArray bAccept() As Boolean)
         For Each b As Boolean In bAccept
