@@ -119,6 +119,8 @@ Module Condition_Set
 				.HScroll1(2).Value = Define.gtInfo.iA1Level
 				.Label1_3(2).Text = Str(Define.gtInfo.iA1Level - 3)
 				
+				.Opt1_1(0).Enabled = True
+				.Opt1_1(1).Enabled = True
 				If Define.gtInfo.iKBlackMode = 0 Then
 					.Opt1_1(0).Checked = True
 					.Opt1_1(1).Checked = False
@@ -127,6 +129,8 @@ Module Condition_Set
 					.Opt1_1(1).Checked = True
 				End If
 				
+				.Opt1_6(0).Enabled = True
+				.Opt1_6(1).Enabled = True
 				If Define.gtInfo.iMGPrint = 0 Then
 					.Opt1_6(0).Checked = True
 					.Opt1_6(1).Checked = False
@@ -220,6 +224,8 @@ Module Condition_Set
 					.Combo1_1.SelectedIndex = Define.gtInfo.iPowerSaveMode
 				End If
 				
+				.Opt1_5(0).Enabled = True
+				.Opt1_5(1).Enabled = True
 				' Stored 1 checks the first option, and every other value checks the second.
 				' Applying writes 0 only for the second.
 				If Define.gtInfo.iHRTempControl = 1 Then
@@ -230,6 +236,8 @@ Module Condition_Set
 					.Opt1_5(1).Checked = True
 				End If
 				
+				._Opt1_10_0.Enabled = True
+				._Opt1_10_1.Enabled = True
 				If Define.gtInfo.iPrtQuality = 0 Then
 					._Opt1_10_0.Checked = True
 					._Opt1_10_1.Checked = False

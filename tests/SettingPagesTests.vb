@@ -56,6 +56,23 @@ Public Class SettingPagesTests
         Assert.Equal(" 2", frm.Label1_3(3).Text)
     End Sub
 
+    ' Page 1 drawn with no printer greys its options; drawn again once one is found, they take clicks.
+    <Fact>
+    Public Sub Page1OptionsCanBeSetAgainOnceThePrinterIsBack()
+        Dim frm As MainForm = StartProgram("printers = 0" & vbLf, "")
+        frm.SSTab1.SelectedIndex = 1
+        IO.File.WriteAllText(IO.Path.Combine(Folder, USB), "printers = 1" & vbLf)
+        frm.SSTab1.SelectedIndex = 0
+        Answer(True)
+        frm.Cmd0_2.PerformClick()
+        frm.SSTab1.SelectedIndex = 1
+        Assert.True({frm.Opt1_1(0), frm.Opt1_6(0), frm.Opt1_5(0), frm._Opt1_10_0}.All(Function(o) o.Enabled))
+        frm._Opt1_10_1.PerformClick()                           ' fast printing
+        Answer(True)
+        frm._Cmd1_0.PerformClick()
+        Assert.Equal(1, UsbBytes("mode_page_" & 24)(6))
+    End Sub
+
     <Fact>
     Public Sub Page2RetransferIsSetFromTheGridsAndCheckBoxesAndShownAfterARestart()
         Dim frm As MainForm = StartProgram()
