@@ -103,6 +103,7 @@ Module Media_Detail
         ' frame is disabled and the film is chosen by hand.
         If gtInq.iFirmID1 = 1 Then
             MainForm.Combo4(1).Enabled = False
+            MainForm._Frame4_9.Enabled = True
         Else
             MainForm._Frame4_9.Enabled = False
             MainForm.Combo4(1).Enabled = True
