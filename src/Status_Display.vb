@@ -18,15 +18,15 @@ Module Status_Display
     Dim jiRectColor(2) As Integer
 
     ''' <summary>
-    ''' Call before the first Tab0_Draw. It blanks the labels and resets the cached drawing state.
-    ''' </summary>
-    ''' <summary>
     ''' Reads the picture through the file API, which accepts the gsAppPath & "\NAME" paths.
     ''' </summary>
     Private Function LoadImage(ByVal sFile As String) As Image
         Return Image.FromStream(New System.IO.MemoryStream(System.IO.File.ReadAllBytes(sFile)))
     End Function
 
+    ''' <summary>
+    ''' Call before the first Tab0_Draw. It blanks the labels and resets the cached drawing state.
+    ''' </summary>
     Sub Tab0_Init_Draw()
 
         'ステータスタブ関連のコントロールを初期化する。
