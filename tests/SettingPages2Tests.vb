@@ -15,12 +15,6 @@ Public Class SettingPages2Tests
         Return frm
     End Function
 
-    ' The user drags a scroll bar and lets go at iValue.
-    Private Shared Sub Scroll(ByVal bar As ScrollBar, ByVal iValue As Integer)
-        bar.Value = iValue
-        GetType(ScrollBar).GetMethod("OnScroll", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(bar, {New ScrollEventArgs(ScrollEventType.EndScroll, iValue)})
-    End Sub
-
     <Fact>
     Public Sub LaminatorPageSetsModeFilmAndTemperatureAndShowsThemWithItsCountersAfterARestart()
         Dim frm As MainForm = StartProgram()

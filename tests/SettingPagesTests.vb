@@ -11,21 +11,9 @@ Public Class SettingPagesTests
     Private Const USB As String = "PDR43CX.state.txt"
     Private Const LIME As Integer = &HFF00, CYAN As Integer = &HFFFF00, RED As Integer = &HFF
 
-    ' The state text with one byte of the first printer's byte string changed.
-    Private Shared Function WithByte(ByVal sState As String, ByVal sKey As String, ByVal iOffset As Integer, ByVal iValue As Integer) As String
-        Dim iStart As Integer = sState.IndexOf(sKey & " =") + sKey.Length + 2
-        Return sState.Remove(iStart + 3 * iOffset + 1, 2).Insert(iStart + 3 * iOffset + 1, iValue.ToString("X2"))
-    End Function
-
     ' Runs a private event handler of MainForm as its control calls it.
     Private Shared Sub Raise(ByVal frm As MainForm, ByVal sHandler As String, ByVal oSender As Object, ByVal e As EventArgs)
         GetType(MainForm).GetMethod(sHandler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {oSender, e})
-    End Sub
-
-    ' Moves a scroll bar as a user does: the value, then the scroll event that ends the move.
-    Private Shared Sub ScrollTo(ByVal frm As MainForm, ByVal sHandler As String, ByVal bar As HScrollBar, ByVal iValue As Integer)
-        bar.Value = iValue
-        Raise(frm, sHandler, bar, New ScrollEventArgs(ScrollEventType.EndScroll, iValue))
     End Sub
 
     ' Starts again on the stand-in's state as it stands, opens the page and presses its 表示.
@@ -43,7 +31,7 @@ Public Class SettingPagesTests
         frm.SSTab1.SelectedIndex = 1
         frm.Combo1_1.SelectedIndex = 5                          ' power save 30 minutes
         frm._Opt1_10_1.PerformClick()                           ' fast printing
-        ScrollTo(frm, "HScroll1_Scroll", frm.HScroll1(3), 5)     ' YMC density +2
+        Scroll(frm.HScroll1(3), 5)                              ' YMC density +2
         Answer(True)
         frm._Cmd1_0.PerformClick()
         Assert.Equal({5, 5}, {UsbBytes("mode_page_" & 40)(50), UsbBytes("mode_page_" & 40)(54)})
@@ -61,7 +49,7 @@ Public Class SettingPagesTests
     Public Sub Page1OptionsCanBeSetAgainOnceThePrinterIsBack()
         Dim frm As MainForm = StartProgram("printers = 0" & vbLf, "")
         frm.SSTab1.SelectedIndex = 1
-        IO.File.WriteAllText(IO.Path.Combine(Folder, USB), "printers = 1" & vbLf)
+        WriteState(USB, "printers = 1" & vbLf)
         frm.SSTab1.SelectedIndex = 0
         Answer(True)
         frm.Cmd0_2.PerformClick()
@@ -132,7 +120,8 @@ Public Class SettingPagesTests
     Public Sub Page5PropertiesShowWhatThePrinterHoldsWhenOpened()
         Dim frm As MainForm = StartProgram()
         ' magnetic encoder JIS, free counter 77
-        IO.File.WriteAllText(IO.Path.Combine(Folder, USB), WithByte(WithByte(ReadState(USB), "inquiry", 40, 2), "log_page_56", 19, 77))
+        StateByte(0, "inquiry", 40, 2)
+        StateByte(0, "log_page_56", 19, 77)
         frm.SSTab1.SelectedIndex = 5
         Assert.Equal("JIS", frm.Label5(6).Text)
         Assert.Equal(" 77", frm.Label5(32).Text)
@@ -160,7 +149,7 @@ Public Class SettingPagesTests
         Assert.Equal(sBefore, ReadState(USB))
 
         ' The stand-in reports the card in place: the dialog closes by itself and the write goes on.
-        Using WhileWaiting(Sub(w) IO.File.WriteAllText(IO.Path.Combine(Folder, USB), sBefore.Replace("printer_status = 3", "printer_status = 0")))
+        Using WhileWaiting(Sub(w) WriteState(USB, sBefore.Replace("printer_status = 3", "printer_status = 0")))
             Answer(True)
             frm._Cmd1_0.PerformClick()
         End Using
@@ -259,14 +248,13 @@ Public Class SettingPagesTests
     Public Sub Page1ScrollBarsShowTheirValuesAndSetSendsThemBackWithTheirOffsets()
         Dim frm As MainForm = StartProgram()
         frm.SSTab1.SelectedIndex = 1
-        ScrollTo(frm, "HScroll1_Scroll", frm.HScroll1(0), 6)         ' K black density: shown -3
-        ScrollTo(frm, "HScroll1_Scroll", frm.HScroll1(4), 3)         ' retries: as they are
-        ScrollTo(frm, "HScroll1_Scroll", frm.HScroll1(5), -2)        ' antenna offset: sent as 50 - n
-        ScrollTo(frm, "HScroll1_6_Scroll", frm._HScroll1_6, 1)       ' eject speed: sent as 8 + n
+        Scroll(frm.HScroll1(0), 6)                              ' K black density: shown -3
+        Scroll(frm.HScroll1(4), 3)                              ' retries: as they are
+        Scroll(frm.HScroll1(5), -2)                             ' antenna offset: sent as 50 - n
+        Scroll(frm._HScroll1_6, 1)                              ' eject speed: sent as 8 + n
         Assert.Equal({" 3", " 3", "-2", " 1"}, {frm.Label1_3(0).Text, frm.Label1_3(4).Text, frm.Label1_3(5).Text, frm._Label1_3_6.Text})
         ' A move still under way does not change the label.
-        frm.HScroll1(2).Value = 6
-        Raise(frm, "HScroll1_Scroll", frm.HScroll1(2), New ScrollEventArgs(ScrollEventType.ThumbTrack, 6))
+        Scroll(frm.HScroll1(2), 6, ScrollEventType.ThumbTrack)
         Assert.Equal(" 0", frm.Label1_3(2).Text)
 
         Answer(True)
@@ -286,7 +274,8 @@ Public Class SettingPagesTests
         frm._Cmd3_0.PerformClick()
         Assert.Equal({10, 4}, UsbBytes("mode_page_" & 40).Skip(40).Take(2).ToArray())
 
-        frm = StartProgram(WithByte(ReadState(USB), "mode_page_40", 40, 6))
+        StateByte(0, "mode_page_40", 40, 6)
+        frm = StartProgram(ReadState(USB))
         frm.SSTab1.SelectedIndex = 3
         Assert.True(frm.Opt3_1.Checked)
         Assert.DoesNotContain(Enumerable.Range(0, 30), Function(i) frm.Label3_1(CShort(i)).Text = "*")
@@ -295,7 +284,8 @@ Public Class SettingPagesTests
     <Fact>
     Public Sub FilmIsChosenByHandOnlyWhenThePrinterDoesNotReadItsTag()
         StartProgram()
-        Dim frm As MainForm = StartProgram(WithByte(ReadState(USB), "inquiry", 87, 0))
+        StateByte(0, "inquiry", 87, 0)
+        Dim frm As MainForm = StartProgram(ReadState(USB))
         frm.SSTab1.SelectedIndex = 4
         Assert.True(frm.Combo4(1).Enabled)
         frm.Combo4(1).SelectedIndex = 1                         ' standard 750
@@ -303,7 +293,8 @@ Public Class SettingPagesTests
         frm._Cmd4_0.PerformClick()
         Assert.Equal(2, UsbBytes("mode_page_" & 40)(24))
 
-        frm = StartProgram(WithByte(ReadState(USB), "inquiry", 87, 1))
+        StateByte(0, "inquiry", 87, 1)
+        frm = StartProgram(ReadState(USB))
         frm.SSTab1.SelectedIndex = 4
         Assert.False(frm.Combo4(1).Enabled)
         Assert.Equal(1, frm.Combo4(1).SelectedIndex)

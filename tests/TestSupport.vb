@@ -53,7 +53,8 @@ Friend Module TestSupport
         ReDim Define.gtScanPrinter(Define.MAX_DEVICE)
     End Sub
 
-    Private Sub WriteState(ByVal sName As String, ByVal sText As String)
+    ''' <summary>Replaces a state file beside the program, as a person edits it; Nothing removes it.</summary>
+    Public Sub WriteState(ByVal sName As String, ByVal sText As String)
         Dim sPath As String = IO.Path.Combine(Folder, sName)
         If sText Is Nothing Then
             IO.File.Delete(sPath)
@@ -74,6 +75,15 @@ Friend Module TestSupport
         Return If(m.Success, m.Groups(1).Value.Trim(), Nothing)
     End Function
 
+    ''' <summary>Byte i of printer n's byte string sKey in the USB stand-in's state file, or, given a
+    ''' value, sets it.</summary>
+    Public Function StateByte(ByVal n As Integer, ByVal sKey As String, ByVal i As Integer, Optional ByVal iValue As Integer = -1) As Integer
+        Dim sState As String = ReadState("PDR43CX.state.txt")
+        Dim iAt As Integer = sState.IndexOf(sKey & " =", sState.IndexOf("[printer " & n & "]")) + sKey.Length + 3 + 3 * i
+        If iValue >= 0 Then WriteState("PDR43CX.state.txt", sState.Remove(iAt, 2).Insert(iAt, iValue.ToString("X2")))
+        Return Convert.ToInt32(sState.Substring(iAt, 2), 16)
+    End Function
+
     ''' <summary>The hex bytes of such a key; Nothing where it has none.</summary>
     Public Function UsbBytes(ByVal sKey As String) As Integer()
         Dim sValue As String = UsbValue(sKey)
@@ -87,6 +97,12 @@ Friend Module TestSupport
         For i As Integer = 1 To 10
             Main.MainTimer1()
         Next
+    End Sub
+
+    ''' <summary>The user drags a scroll bar and lets go at iValue (or, given a type, is still moving it).</summary>
+    Public Sub Scroll(ByVal bar As ScrollBar, ByVal iValue As Integer, Optional ByVal eType As ScrollEventType = ScrollEventType.EndScroll)
+        bar.Value = iValue
+        GetType(ScrollBar).GetMethod("OnScroll", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(bar, {New ScrollEventArgs(eType, iValue)})
     End Sub
 
     ''' <summary>The next message boxes are answered in this order; past the list they are accepted.</summary>
