@@ -1592,7 +1592,7 @@ ERR_Renamed:
                                 Next iCnt
 
                                 ' Check whether the first IP address is a linklocal IP address(fe80::/16).
-                                If (gtScanPrinter(giPrtMax).cIPv6Addr(0) = &HFE) Or (gtScanPrinter(giPrtMax).cIPv6Addr(1) = &H80) Then
+                                If (gtScanPrinter(giPrtMax).cIPv6Addr(0) = &HFE) And (gtScanPrinter(giPrtMax).cIPv6Addr(1) = &H80) Then
                                     ' When this test passes, the second address replaces the first
                                     ' unless the second is all zeros.
                                     For iCnt = 0 To 15
@@ -2127,7 +2127,7 @@ ERR_Renamed:
         iRes = P_CheckReply(ghUDPCCB, giNetErrorCode, iSeqNumber, iReplyDataType, cReplyBuf(0), iReplyDataLen, iReplyTMO)
         If (iRes < 0) Then GoTo EndLoop
         If (iRes > 0) Then iRes = -6 : GoTo EndLoop
-        If (iSeqNumberReq <> iSeqNumber) Then GoTo EndLoop
+        If (iSeqNumberReq <> iSeqNumber) Then iRes = -16 : GoTo EndLoop
 
         ' Only the first entry is read. The name is up to 10 bytes from offset 3, and copying
         ' stops after a zero byte.
@@ -2218,7 +2218,7 @@ EndLoop:
         iRes = P_CheckReply(ghUDPCCB, giNetErrorCode, iSeqNumber, iReplyDataType, cReplyBuf(0), iReplyDataLen, iReplyTMO)
         If (iRes < 0) Then GoTo EndLoop
         If (iRes > 0) Then iRes = -6 : GoTo EndLoop
-        If (iSeqNumberReq <> iSeqNumber) Then GoTo EndLoop
+        If (iSeqNumberReq <> iSeqNumber) Then iRes = -16 : GoTo EndLoop
 
 
         iOffset = 0
@@ -2327,7 +2327,7 @@ EndLoop:
 
         Dim ITmp2 As Integer
         Dim iTmp3 As Integer
-        Dim pcInfo(436) As Byte
+        Dim pcInfo(543) As Byte
 
 
         GetNetworkInfomation0 = 0
@@ -2364,7 +2364,7 @@ EndLoop:
         iRes = P_CheckReply(ghUDPCCB, giNetErrorCode, iSeqNumber, iReplyDataType, cReplyBuf(0), iReplyDataLen, iReplyTMO)
         If (iRes < 0) Then GoTo EndLoop
         If (iRes > 0) Then iRes = -6 : GoTo EndLoop
-        If (iSeqNumberReq <> iSeqNumber) Then GoTo EndLoop
+        If (iSeqNumberReq <> iSeqNumber) Then iRes = -16 : GoTo EndLoop
 
 
         iOffset = 0
@@ -2427,7 +2427,7 @@ EndLoop:
         iRes = P_CheckReply(ghUDPCCB, giNetErrorCode, iSeqNumber, iReplyDataType, cReplyBuf(0), iReplyDataLen, iReplyTMO)
         If (iRes < 0) Then GoTo EndLoop
         If (iRes > 0) Then iRes = -6 : GoTo EndLoop
-        If (iSeqNumberReq <> iSeqNumber) Then GoTo EndLoop
+        If (iSeqNumberReq <> iSeqNumber) Then iRes = -16 : GoTo EndLoop
 
         iOffset = 0
 
@@ -2466,7 +2466,7 @@ EndLoop:
 
         If (iRes < 0) Then GoTo EndLoop
         If (iRes > 0) Then iRes = -6 : GoTo EndLoop
-        If (iSeqNumberReq <> iSeqNumber) Then GoTo EndLoop
+        If (iSeqNumberReq <> iSeqNumber) Then iRes = -16 : GoTo EndLoop
 
 
         ReDim Preserve gsOwnerName(4)
@@ -2476,8 +2476,8 @@ EndLoop:
         giJobMax = pcInfo(0)
         If (giJobMax > 5) Then giJobMax = 5
 
-        ' Copies 436 bytes, which is 218 words, into wBuffer, which holds 272 words.
-        Buffer.BlockCopy(pcInfo, 0, wBuffer, 0, 436)
+        ' Copies 544 bytes, which is 272 words, filling wBuffer, which holds 272 words.
+        Buffer.BlockCopy(pcInfo, 0, wBuffer, 0, 544)
 
         For i = 0 To giJobMax - 1
 
@@ -2603,7 +2603,7 @@ EndLoop:
         iRes = P_CheckReply(ghUDPCCB, giNetErrorCode, iSeqNumber, iReplyDataType, cReplyBuf(0), iReplyDataLen, iReplyTMO)
         If (iRes < 0) Then GoTo EndLoop
         If (iRes > 0) Then iRes = -6 : GoTo EndLoop
-        If (iSeqNumberReq <> iSeqNumber) Then GoTo EndLoop
+        If (iSeqNumberReq <> iSeqNumber) Then iRes = -16 : GoTo EndLoop
 
 
         iOffset = 0
@@ -2681,7 +2681,7 @@ EndLoop:
         iRes = P_CheckReply(ghUDPCCB, giNetErrorCode, iSeqNumber, iReplyDataType, cReplyBuf(0), iReplyDataLen, iReplyTMO)
         If (iRes < 0) Then GoTo EndLoop
         If (iRes > 0) Then iRes = -6 : GoTo EndLoop
-        If (iSeqNumberReq <> iSeqNumber) Then GoTo EndLoop
+        If (iSeqNumberReq <> iSeqNumber) Then iRes = -16 : GoTo EndLoop
 
         iOffset = 0
 
@@ -2885,7 +2885,7 @@ EndLoop:
         iRes = P_CheckReply(ghUDPCCB, giNetErrorCode, iSeqNumber, iReplyDataType, cReplyBuf(0), iReplyDataLen, iReplyTMO)
         If (iRes < 0) Then GoTo EndLoop
         If (iRes > 0) Then iRes = -6 : GoTo EndLoop
-        If (iSeqNumberReq <> iSeqNumber) Then GoTo EndLoop
+        If (iSeqNumberReq <> iSeqNumber) Then iRes = -16 : GoTo EndLoop
 
 
         iOffset = 0
@@ -3060,7 +3060,7 @@ EndLoop:
         iRes = P_CheckReply(ghUDPCCB, giNetErrorCode, iSeqNumber, iReplyDataType, cReplyBuf(0), iReplyDataLen, iReplyTMO)
         If (iRes < 0) Then GoTo EndLoop
         If (iRes > 0) Then iRes = -6 : GoTo EndLoop
-        If (iSeqNumberReq <> iSeqNumber) Then GoTo EndLoop
+        If (iSeqNumberReq <> iSeqNumber) Then iRes = -16 : GoTo EndLoop
 
 
         iOffset = 0
@@ -3104,7 +3104,7 @@ EndLoop:
         iRes = P_CheckReply(ghUDPCCB, giNetErrorCode, iSeqNumber, iReplyDataType, cReplyBuf(0), iReplyDataLen, iReplyTMO)
         If (iRes < 0) Then GoTo EndLoop
         If (iRes > 0) Then iRes = -6 : GoTo EndLoop
-        If (iSeqNumberReq <> iSeqNumber) Then GoTo EndLoop
+        If (iSeqNumberReq <> iSeqNumber) Then iRes = -16 : GoTo EndLoop
         iOffset = 0
 
         For i = 0 To iReplyDataLen - 1
@@ -3247,7 +3247,7 @@ EndLoop:
         iRes = P_CheckReply(ghUDPCCB, giNetErrorCode, iSeqNumber, iReplyDataType, cReplyBuf(0), iReplyDataLen, iReplyTMO)
         If (iRes < 0) Then GoTo EndLoop
         If (iRes > 0) Then iRes = -6 : GoTo EndLoop
-        If (iSeqNumberReq <> iSeqNumber) Then GoTo EndLoop
+        If (iSeqNumberReq <> iSeqNumber) Then iRes = -16 : GoTo EndLoop
 
         iOffset = 0
 
@@ -3310,7 +3310,7 @@ EndLoop:
         iRes = P_CheckReply(ghUDPCCB, giNetErrorCode, iSeqNumber, iReplyDataType, cReplyBuf(0), iReplyDataLen, iReplyTMO)
         If (iRes < 0) Then GoTo EndLoop
         If (iRes > 0) Then iRes = -6 : GoTo EndLoop
-        If (iSeqNumberReq <> iSeqNumber) Then GoTo EndLoop
+        If (iSeqNumberReq <> iSeqNumber) Then iRes = -16 : GoTo EndLoop
 
         iOffset = 0
 
@@ -3468,7 +3468,7 @@ EndLoop:
 
         If (iRes < 0) Then GoTo EndLoop
         If (iRes > 0) Then iRes = -6 : GoTo EndLoop
-        If (iSeqNumberReq <> iSeqNumber) Then GoTo EndLoop
+        If (iSeqNumberReq <> iSeqNumber) Then iRes = -16 : GoTo EndLoop
 
 
         iOffset = 0
@@ -3565,7 +3565,7 @@ EndLoop:
         iRes = P_CheckReply(ghUDPCCB, giNetErrorCode, iSeqNumber, iReplyDataType, cReplyBuf(0), iReplyDataLen, iReplyTMO)
         If (iRes < 0) Then GoTo EndLoop
         If (iRes > 0) Then iRes = -6 : GoTo EndLoop
-        If (iSeqNumberReq <> iSeqNumber) Then GoTo EndLoop
+        If (iSeqNumberReq <> iSeqNumber) Then iRes = -16 : GoTo EndLoop
 
         iOffset = 0
 
@@ -3715,7 +3715,7 @@ EndLoop:
         iRes = P_CheckReply(ghUDPCCB, giNetErrorCode, iSeqNumber, iReplyDataType, cReplyBuf(0), iReplyDataLen, iReplyTMO)
         If (iRes < 0) Then GoTo EndLoop
         If (iRes > 0) Then iRes = -6 : GoTo EndLoop
-        If (iSeqNumberReq <> iSeqNumber) Then GoTo EndLoop
+        If (iSeqNumberReq <> iSeqNumber) Then iRes = -16 : GoTo EndLoop
 
 
         iOffset = 0
@@ -3873,7 +3873,7 @@ EndLoop:
         iRes = P_CheckReply(ghUDPCCB, giNetErrorCode, iSeqNumber, iReplyDataType, cReplyBuf(0), iReplyDataLen, iReplyTMO)
         If (iRes < 0) Then GoTo EndLoop
         If (iRes > 0) Then iRes = -6 : GoTo EndLoop
-        If (iSeqNumberReq <> iSeqNumber) Then GoTo EndLoop
+        If (iSeqNumberReq <> iSeqNumber) Then iRes = -16 : GoTo EndLoop
 
         iOffset = 0
 
@@ -3975,7 +3975,7 @@ EndLoop:
         iRes = P_CheckReply(ghUDPCCB, giNetErrorCode, iSeqNumber, iReplyDataType, cReplyBuf(0), iReplyDataLen, iReplyTMO)
         If (iRes < 0) Then GoTo EndLoop
         If (iRes > 0) Then iRes = -6 : GoTo EndLoop
-        If (iSeqNumberReq <> iSeqNumber) Then GoTo EndLoop
+        If (iSeqNumberReq <> iSeqNumber) Then iRes = -16 : GoTo EndLoop
 
 
         ' Only the first entry of the property reply is read, at fixed offsets; the MAC address is
@@ -4110,7 +4110,7 @@ EndLoop:
 
         If (iRes < 0) Then GoTo EndLoop
         If (iRes > 0) Then iRes = -6 : GoTo EndLoop
-        If (iSeqNumberReq <> iSeqNumber) Then GoTo EndLoop
+        If (iSeqNumberReq <> iSeqNumber) Then iRes = -16 : GoTo EndLoop
 
 
         iOffset = 0
@@ -4159,7 +4159,7 @@ EndLoop:
         iRes = P_CheckReply(ghUDPCCB, giNetErrorCode, iSeqNumber, iReplyDataType, cReplyBuf(0), iReplyDataLen, iReplyTMO)
         If (iRes < 0) Then GoTo EndLoop
         If (iRes > 0) Then iRes = -6 : GoTo EndLoop
-        If (iSeqNumberReq <> iSeqNumber) Then GoTo EndLoop
+        If (iSeqNumberReq <> iSeqNumber) Then iRes = -16 : GoTo EndLoop
 
 
         iOffset = 0
@@ -4344,7 +4344,7 @@ EndLoop:
         iRes = P_CheckReply(ghUDPCCB, giNetErrorCode, iSeqNumber, iReplyDataType, cReplyBuf(0), iReplyDataLen, iReplyTMO)
         If (iRes < 0) Then GoTo EndLoop
         If (iRes > 0) Then iRes = -6 : GoTo EndLoop
-        If (iSeqNumberReq <> iSeqNumber) Then GoTo EndLoop
+        If (iSeqNumberReq <> iSeqNumber) Then iRes = -16 : GoTo EndLoop
 
 
         iOffset = 0

@@ -77,8 +77,8 @@ enum reply_type { REPLY_STATUS = 1, REPLY_SETTING, REPLY_PROPERTY, REPLY_SET_VAL
 #define MAX_JOBS     8
 #define REQ_SIZE     512                /* Common.vb's cPrinterInfo(512) */
 #define REPLY_SIZE   512                /* cReplyBuf(512) */
-#define QUEUE_SIZE   436                /* GetNetworkInfomation0 reads the queue into pcInfo(436) */
-#define QUEUE_JOBS   4                  /* 4 + 108 * 4 = 436 */
+#define QUEUE_SIZE   544                /* GetNetworkInfomation0 reads the queue into pcInfo(543) */
+#define QUEUE_JOBS   5                  /* 4 + 108 * 5 = 544 */
 #define MAX_HANDLES  64
 #define MAX_LISTS    8
 #define LIST_SLOTS   10
@@ -131,7 +131,7 @@ static struct handle {
     unsigned char addr[16];
     int pending;                        /* 1: a request was sent and not yet checked */
     int answered, seq, type, error, len;
-    unsigned char reply[REPLY_SIZE];
+    unsigned char reply[QUEUE_SIZE];    /* the queue reply is the longest */
 } handles[MAX_HANDLES];
 
 static struct list {
@@ -951,7 +951,7 @@ static void put_utf16(unsigned char *d, const char *s, int n)
 /*
  * Asks for the print queue. The reply: byte 0 the job count, then from byte 4 one 108-byte record
  * per job: the owner (16 UTF-16LE characters), the document name (32) and 12 spare bytes. Only
- * the first four jobs fit the 436 bytes the program reads.
+ * the first five jobs fit the 544 bytes the program reads.
  */
 int P_QueryQueueStatus(int hCCB, int *piErrorCode, int *piSeqNumber)
 {
