@@ -306,7 +306,7 @@ Module Condition_Set
 				End If
 			End If
 			
-            Define.gtInfo.iMGRetry = Val(.Label1_3(4).Text)
+            If Define.gtInq.iOptMG <> 0 Then Define.gtInfo.iMGRetry = Val(.Label1_3(4).Text)
 			
 			If .Opt1_2(0).Checked Then
                 Define.gtInfo.iISOMode = 0
@@ -338,7 +338,7 @@ Module Condition_Set
 			End If
 			
             Define.gtInfo.iLEjectSpeed = Val(._Label1_3_6.Text) + 8
-            Define.gtInfo.iOftAntenna = 50 - Val(._Label1_3_5.Text)
+            If Define.gtInq.iOptICAntena <> 0 Then Define.gtInfo.iOftAntenna = 50 - Val(._Label1_3_5.Text)
 		End With
 		
 		' Values are already written into the shared settings before sending, so they stay changed
