@@ -24,11 +24,11 @@ Friend Class IPv6GetForm
         '************************************************
 
         ' 有効なプリンターが無い場合は
-        If giPrtMax = 0 Then
+        If giPrtMax = 0 AndAlso Cmd1.GetIndex(Sender) = 1 Then
             ' メッセージを表示して終了する
             MsgBox("プリンターが接続されていません。", MsgBoxStyle.Exclamation, "K65ステータスモニター")
-            ' The printer count is checked before the index, so with no printer even close only
-            ' shows this warning.
+            ' The printer count is checked only for the display button, so close still
+            ' works with no printer.
             Return
         End If
 
