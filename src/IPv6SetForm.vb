@@ -26,13 +26,13 @@ Friend Class IPv6SetForm
     '   引数　：  ARG1 - IN       : Sender     - Object ｲﾍﾞﾝﾄを発生させたコントロール
     '             ARG2 - IN       : Events     - Eventｲﾍﾞﾝﾄ(MouseDown,MouseMove,...)
     Private Sub Cmd1_Click(ByVal Sender As System.Object, ByVal Events As System.EventArgs) Handles Cmd1.Click
+        ' The index is set in the designer: 0 sends the settings, 1 reloads them, 2 closes the
+        ' form.
+        Dim Index As Integer = Cmd1.GetIndex(CType(Sender, System.Windows.Forms.Button))
         'プリンター未設定
-        If giPrtMax = 0 Then
+        If giPrtMax = 0 AndAlso (Index = 0 OrElse Index = 1) Then
             MsgBox("プリンターが接続されていません。", MsgBoxStyle.Exclamation, "K65ステータスモニター")
         Else
-            ' The index is set in the designer: 0 sends the settings, 1 reloads them, 2 closes the
-            ' form.
-            Dim Index As Integer = Cmd1.GetIndex(CType(Sender, System.Windows.Forms.Button))
             Dim iRtn As Integer
             Select Case Index
                 Case 0
