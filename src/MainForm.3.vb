@@ -416,9 +416,10 @@ Partial Friend Class MainForm
         '---------------------------------------------------------------------------
         If giPrtMax = 0 Then '----- No printer -----
             MsgBox("プリンターが接続されていません。", MsgBoxStyle.Exclamation + MsgBoxStyle.OKOnly, "K65ステータスモニター")
+            Exit Sub
         End If
         ' giPrinterSelectIF 0 opens the setting form and any other value opens the reading form.
-        ' The form opens whether or not the printer check above showed its message.
+        ' The form opens only when a printer is connected.
         If giPrinterSelectIF = 0 Then 'Set
             VB6.ShowForm(IPv6SetForm, 1, Me)
         Else
