@@ -50,7 +50,7 @@ Public Class GroupBoxEx
 		
 		'[Section3]
 		'コントロールの内枠を線描画
-		Dim drawArea As Rectangle = e.ClipRectangle       '描画サイズを取得
+		Dim drawArea As Rectangle = Me.ClientRectangle       '描画サイズを取得
 		' Moves the top line to mid-caption height. Text 12 px high puts it 6 px down; 13 px gives
 		' 6.5, which rounds to 6.
 		drawArea.Y += paintedSize.Height / 2            '幅を文字の高さに合わせて縮小
@@ -59,16 +59,20 @@ Public Class GroupBoxEx
 		
 		'[Section4]
 		'コントロール名表示領域を背景色で塗り潰し
-		Dim textRect As Rectangle = e.ClipRectangle       '描画サイズを取得
+		Dim textRect As Rectangle = Me.ClientRectangle       '描画サイズを取得
 		' Paints over the border line under the caption, 6 px from the left edge.
 		textRect.X += 6                                 '縮小した幅の場所に文字を描画
 		textRect.Width = paintedSize.Width              '幅を文字の幅に合わせて縮小
 		textRect.Height = paintedSize.Height            '高さを文字の高さに合わせて縮小
-		e.Graphics.FillRectangle(New SolidBrush(Me.BackColor), textRect)    '背景色で塗り潰し
+		Using backBrush As New SolidBrush(Me.BackColor)
+			e.Graphics.FillRectangle(backBrush, textRect)    '背景色で塗り潰し
+		End Using
 		
 		'[Section5]
 		'コントロール名描画
-		e.Graphics.DrawString(Me.Text, Me.Font, New SolidBrush(Me.ForeColor), textRect)    '文字の描画処理
+		Using textBrush As New SolidBrush(Me.ForeColor)
+			e.Graphics.DrawString(Me.Text, Me.Font, textBrush, textRect)    '文字の描画処理
+		End Using
 		
 	End Sub
 	
