@@ -100,11 +100,14 @@ Module Other
             MainForm._Opt6_4_1.Checked = False
         Else
             MainForm.Combo6_1.SelectedIndex = 0
+            MainForm.Combo6_1.Enabled = True
             MainForm.Opt6(0).Enabled = True
             MainForm.Opt6(1).Enabled = True
             MainForm.Opt6(0).Checked = True
             MainForm.Cmd6(0).Enabled = True
             MainForm.Cmd6(2).Enabled = True
+            MainForm._Opt6_3_0.Enabled = True
+            MainForm._Opt6_3_1.Enabled = True
             If gtInfo.iBuzzerMode = 0 Then
                 MainForm._Opt6_3_0.Checked = True
                 MainForm._Opt6_3_1.Checked = False
@@ -123,6 +126,8 @@ Module Other
                 MainForm.Combo6_2.Enabled = True
                 MainForm.Combo6_2.SelectedIndex = gtInfo.iDisplayCounter
             End If
+            MainForm._Opt6_4_0.Enabled = True
+            MainForm._Opt6_4_1.Enabled = True
             If gtInfo.iLCDFont = 0 Then
                 MainForm._Opt6_4_0.Checked = True
                 MainForm._Opt6_4_1.Checked = False
@@ -197,6 +202,7 @@ Module Other
         If objDialog.ShowDialog() = DialogResult.OK Then
             MainForm.Text6.Text = objDialog.FileName
         End If
+        objDialog.Dispose()
 
     End Sub
 
