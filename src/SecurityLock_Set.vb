@@ -154,9 +154,8 @@ Module SecurityLock_Set
             '変更なら
             'パスワードの確認
             If giSecurityLock = 2 Then
-                ' Option Compare Text makes this comparison case-insensitive, so "abc" and "ABC"
-                ' count as matching.
-                If MainForm.Text9_2(0).Text <> MainForm.Text9_2(1).Text Then
+                ' Ordinal comparison, so "abc" and "ABC" do not count as matching.
+                If Not String.Equals(MainForm.Text9_2(0).Text, MainForm.Text9_2(1).Text, StringComparison.Ordinal) Then
                     MsgBox("入力されたパスワードは一致しません。", MsgBoxStyle.Exclamation, "K65ステータスモニター")
                     Exit Sub
                 End If
@@ -164,14 +163,21 @@ Module SecurityLock_Set
             sPassWord = MainForm.Text9_2(0).Text
             iStringLen = Len(sPassWord)
 
+            For i = 0 To 7
+                If i < iStringLen Then
+                    If Asc(Mid(sPassWord, i + 1, 1)) < 0 Or Asc(Mid(sPassWord, i + 1, 1)) > 255 Then
+                        MsgBox("パスワードに使用できない文字が含まれています。", MsgBoxStyle.Exclamation, "K65ステータスモニター")
+                        Exit Sub
+                    End If
+                End If
+            Next
+
             ' Packs the password into 8 bytes, zero-padded. "ab12" gives a, b, 1, 2 followed by
             ' four zeros. iStringLen keeps the full text length.
             For i = 0 To 7
 
                 If i < iStringLen Then
 
-                    ' Asc of a character beyond single-byte range gives a value CByte cannot hold,
-                    ' and that raises OverflowException.
                     gcSecurityPwd(i) = CByte(Asc(Mid(sPassWord, i + 1, 1)))
 
                 Else
