@@ -303,7 +303,13 @@ Module IPsec_Set
 			
 			'asscii code translate
 			For j = 0 To iLen - 1
-				aiTemp(j) = Asc(Mid(sTemp, j + 1, 1))
+				i = Asc(Mid(sTemp, j + 1, 1))
+				If i < 0 Or i > 255 Then
+					MsgBox("証明書のパスワードに使用できない文字があります。", MsgBoxStyle.Exclamation, "K65ステータスモニター")
+					IPSecSetting = -150994945
+					Exit Function
+				End If
+				aiTemp(j) = i
 			Next j
 			
 			' Counts the zero terminator already in the cleared buffer. "abc" is sent as 4 bytes.
