@@ -161,6 +161,7 @@ Module IPsec_Set
 			sFilename = ""
 			Ret_FileSelect = False
 		End If
+		ofd.Dispose()
 
 		IPSec_FileSelect = Ret_FileSelect
 		
