@@ -528,9 +528,11 @@ Module Status_Display
             Dim Color As System.Drawing.Color = Drawing.ColorTranslator.FromOle(jiRectColor(Index))
             sbmain = New SolidBrush(Color)
             Events.Graphics.FillRectangle(sbmain, 0, 0, jiRectPos(Index), jiRectHeight(Index))
+            sbmain.Dispose()
         Else
             Events.Graphics.FillRectangle(sb, jiRectPos(Index), 0, jiRectWidth(Index), jiRectHeight(Index))
         End If
+        sb.Dispose()
 
 
     End Sub
