@@ -120,6 +120,12 @@ Public Class NetworkTests
         Assert.Equal("70", frm.Label0_3(0).Text)
         Assert.Equal(" 56", frm.Label0_8.Text)
         Assert.Equal({"Member card 0012", "Visitor pass 0345"}, Items(frm.Combo2(1)))
+        ' The queue reply holds five jobs of 108 bytes after a 4-byte header.
+        EditState("job =", "")
+        EditState("\[printer 0\]", "[printer 0]" & String.Concat(Enumerable.Range(1, 5).Select(Function(i) vbLf & "job = op" & i & " | card " & i)))
+        Poll(frm)
+        Assert.Equal({"op1", "op5"}, {Items(frm.Combo2(0)).First(), Items(frm.Combo2(0)).Last()})
+        Assert.Equal(Enumerable.Range(1, 5).Select(Function(i) "card " & i).ToArray(), Items(frm.Combo2(1)))
 
         EditState("status 1 =", "status 1 = FF 02 D0 00")
         Poll(frm)

@@ -230,7 +230,7 @@ Public Class SettingPages2Tests
     End Sub
 
     <Fact>
-    Public Sub LockRefusesPasswordEntriesThatDifferAndAWrongPassword()
+    Public Sub LockRefusesPasswordEntriesThatDifferEvenInCaseAndAWrongPassword()
         Dim frm As MainForm = StartProgram("[printer 0]" & vbLf & "security_lock = 1" & vbLf & "security_password = pw12" & vbLf)
         frm.SSTab1.SelectedIndex = 8
         Assert.True(frm.Opt9(1).Checked)
@@ -240,20 +240,22 @@ Public Class SettingPages2Tests
         Assert.Equal("1", UsbValue("security_lock"))
         Assert.Equal("設定されているセキュリティキーと一致しません。", Messages.Last())
 
-        ' Deleting the key needs the key too; setting a new one needs both entries alike.
+        ' Deleting the key needs the key too; setting a new one needs both entries alike, in case too.
         frm.Opt9(3).Checked = True
         frm.Text9_2(0).Text = "pw1"
         Answer(True)
         frm.Cmd9(0).PerformClick()
         Assert.Equal("pw12", UsbValue("security_password"))
-        frm.Opt9(2).Checked = True
-        frm.Text9_2(0).Text = "new1"
-        frm.Text9_2(1).Text = "new2"
-        Answer(True)
-        frm.Cmd9(0).PerformClick()
-        Assert.Equal("入力されたパスワードは一致しません。", Messages.Last())
+        For Each sSecond As String In {"new2", "NEW1"}
+            frm.Opt9(2).Checked = True
+            frm.Text9_2(0).Text = "new1"
+            frm.Text9_2(1).Text = sSecond
+            Answer(True)
+            frm.Cmd9(0).PerformClick()
+            Assert.Equal("入力されたパスワードは一致しません。", Messages.Last())
+        Next
         Assert.Equal("pw12", UsbValue("security_password"))
-        Assert.Equal(6, Messages.Count)
+        Assert.Equal(8, Messages.Count)
     End Sub
 
     <Fact>

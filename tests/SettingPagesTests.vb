@@ -245,7 +245,7 @@ Public Class SettingPagesTests
     End Sub
 
     <Fact>
-    Public Sub Page1ScrollBarsShowTheirValuesAndSetSendsThemBackWithTheirOffsets()
+    Public Sub Page1ScrollBarsShowTheirValuesAndSetSendsThemBackWithTheirOffsetsOrKeepsThoseOfAMissingOption()
         Dim frm As MainForm = StartProgram()
         frm.SSTab1.SelectedIndex = 1
         Scroll(frm.HScroll1(0), 6)                              ' K black density: shown -3
@@ -263,6 +263,16 @@ Public Class SettingPagesTests
         Assert.Equal(3, UsbBytes("mode_page_" & 42)(11))
         Assert.Equal({9, 52}, {UsbBytes("mode_page_" & 24)(14), UsbBytes("mode_page_" & 24)(16)})
         Assert.Equal(3, UsbBytes("mode_page_" & 40)(48))
+
+        ' Without the media guard and antenna options their bars are off and blank, and 設定 keeps
+        ' what the printer holds.
+        StateByte(0, "inquiry", 40, 0)
+        StateByte(0, "inquiry", 43, 0)
+        frm = StartProgram(ReadState(USB))
+        frm.SSTab1.SelectedIndex = 1
+        Answer(True)
+        frm._Cmd1_0.PerformClick()
+        Assert.Equal({3, 52}, {UsbBytes("mode_page_" & 42)(11), UsbBytes("mode_page_" & 24)(16)})
     End Sub
 
     <Fact>
