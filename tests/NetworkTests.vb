@@ -66,7 +66,7 @@ Public Class NetworkTests
         Return combo.Items.Cast(Of Object).Select(Function(o) o.ToString()).ToArray()
     End Function
 
-    ' Job 18: the search lists the network printers beside the USB one; IPTYPE=6 searches IPv6.
+    ' The search lists the network printers beside the USB one; IPTYPE=6 searches IPv6.
     <Fact>
     Public Sub SearchListsTheNetworkPrintersBesideTheUsbOneInTheFamilyTheIniNames()
         Dim frm As MainForm = StartProgram(ONE_USB)
@@ -85,7 +85,7 @@ Public Class NetworkTests
         Assert.Equal("印刷できます", frm.Label0_1.Text)
     End Sub
 
-    ' Job 19: an address typed on page 7 is added, kept in the INI across a restart and deleted.
+    ' An address typed on page 7 is added, kept in the INI across a restart and deleted.
     <Fact>
     Public Sub TypedAddressIsAddedKeptAcrossARestartAndDeleted()
         Dim frm As MainForm = StartProgram(ONE_USB, NET_AND_DIRECT)
@@ -110,7 +110,7 @@ Public Class NetworkTests
         Assert.DoesNotContain("IPTABLE", IO.File.ReadAllText(IO.Path.Combine(Folder, "StatusMonitor.ini")))
     End Sub
 
-    ' Job 20: the status page over the network follows the printer; one that stops answering is
+    ' The status page over the network follows the printer; one that stops answering is
     ' kept through the three retries Common.GetPrinterStatus counts and is dropped at the fourth.
     <Fact>
     Public Sub StatusPageFollowsTheNetworkPrinterUntilItStopsAnswering()
@@ -144,7 +144,7 @@ Public Class NetworkTests
         Assert.Equal({"No Printer"}, Items(frm.Combo0))
     End Sub
 
-    ' Job 20: 設定 on each setting page reaches the network printer, and after a restart each
+    ' 設定 on each setting page reaches the network printer, and after a restart each
     ' page reads it back (page 5 only shows, page 8 has its own test).
     <Fact>
     Public Sub EachSettingPageSetsTheNetworkPrinterAndShowsItAfterARestart()
@@ -185,7 +185,7 @@ Public Class NetworkTests
         Assert.Equal("PRNX", frm.Text7(0).Text)
     End Sub
 
-    ' Job 20: the lock page sets a password and locks the network printer through Px_SecurityLock.
+    ' The lock page sets a password and locks the network printer through Px_SecurityLock.
     <Fact>
     Public Sub LockPageSetsAPasswordAndLocksTheNetworkPrinter()
         Dim frm As MainForm = StartProgram(NO_USB, ONE_NET)
@@ -203,7 +203,7 @@ Public Class NetworkTests
         Assert.Equal(3, Messages.Count)
     End Sub
 
-    ' Job 20: 詳細設定... of page 7 opens IPv6GetForm with the printer's addresses (setting 14
+    ' 詳細設定... of page 7 opens IPv6GetForm with the printer's addresses (setting 14
     ' holds as many as its data code counts), and its 表示 reads them again.
     <Fact>
     Public Sub IPv6ViewShowsTheAddressesThePrinterReports()
