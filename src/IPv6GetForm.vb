@@ -23,17 +23,17 @@ Friend Class IPv6GetForm
         '*        閉じる                                  *
         '************************************************
 
+        ' Indexes are set in the designer: 1 is display, 2 is close.
+        Dim Index As Short = Cmd1.GetIndex(Sender)
+
         ' 有効なプリンターが無い場合は
-        If giPrtMax = 0 AndAlso Cmd1.GetIndex(Sender) = 1 Then
+        If giPrtMax = 0 AndAlso Index = 1 Then
             ' メッセージを表示して終了する
             MsgBox("プリンターが接続されていません。", MsgBoxStyle.Exclamation, "K65ステータスモニター")
             ' The printer count is checked only for the display button, so close still
             ' works with no printer.
             Return
         End If
-
-        ' Indexes are set in the designer: 1 is display, 2 is close.
-        Dim Index As Short = Cmd1.GetIndex(Sender)
 
         Select Case Index
             Case 1

@@ -121,6 +121,7 @@ Module SecurityLock_Set
         Dim sParam As String
         Dim sPassWord As String
         Dim i As Integer
+        Dim iChar As Integer
         Dim kikaku As Integer
 
         iRtn = 0
@@ -163,22 +164,18 @@ Module SecurityLock_Set
             sPassWord = MainForm.Text9_2(0).Text
             iStringLen = Len(sPassWord)
 
-            For i = 0 To 7
-                If i < iStringLen Then
-                    If Asc(Mid(sPassWord, i + 1, 1)) < 0 Or Asc(Mid(sPassWord, i + 1, 1)) > 255 Then
-                        MsgBox("パスワードに使用できない文字が含まれています。", MsgBoxStyle.Exclamation, "K65ステータスモニター")
-                        Exit Sub
-                    End If
-                End If
-            Next
-
             ' Packs the password into 8 bytes, zero-padded. "ab12" gives a, b, 1, 2 followed by
             ' four zeros. iStringLen keeps the full text length.
             For i = 0 To 7
 
                 If i < iStringLen Then
 
-                    gcSecurityPwd(i) = CByte(Asc(Mid(sPassWord, i + 1, 1)))
+                    iChar = Asc(Mid(sPassWord, i + 1, 1))
+                    If iChar < 0 Or iChar > 255 Then
+                        MsgBox("パスワードに使用できない文字が含まれています。", MsgBoxStyle.Exclamation, "K65ステータスモニター")
+                        Exit Sub
+                    End If
+                    gcSecurityPwd(i) = CByte(iChar)
 
                 Else
 
