@@ -285,6 +285,7 @@ Module PrinterSelect
         Dim cGate(3) As Byte                ' デフォルトゲートウェイ
         Dim strMsg As String
         Dim strTemp As String
+        Dim iChar As Integer
 
         strMsg = ""
 
@@ -294,7 +295,12 @@ Module PrinterSelect
         ' bytes are zero-filled, so a full 10-character name has no terminator.
         For i = 0 To 9
             If i < nLen Then
-                gtInfo.cPrinterName(i) = Asc(Mid(strTemp, i + 1, 1))
+                iChar = Asc(Mid(strTemp, i + 1, 1))
+                If iChar < 0 Or iChar > 255 Then
+                    MsgBox("プリンター名に使用できない文字が含まれています。", MsgBoxStyle.Exclamation, "K65ステータスモニター")
+                    Exit Sub
+                End If
+                gtInfo.cPrinterName(i) = iChar
             Else
                 gtInfo.cPrinterName(i) = &H0
             End If

@@ -399,6 +399,7 @@ Module Define
             Dim i As Integer
 
             tDst = tSrc
+            tDst.Initialize()
             For i = 0 To 3
                 tDst.cIPv4Addr(i) = tSrc.cIPv4Addr(i)
                 tDst.cIPv4NetMask(i) = tSrc.cIPv4NetMask(i)

@@ -264,6 +264,7 @@ Public Class SettingPages2Tests
         frm.SSTab1.SelectedIndex = 7
         Dim aiPage() As Integer = UsbBytes("mode_page_45")
         frm.Option7_2(1).Checked = True
+        frm.Text7(0).Text = "TYPED"
         For Each asCase As String() In {({"127.0.0.256", "255.0.0.0", "127.0.0.1", "<IP Address>127.0.0.256"}),
                                         ({"127.0.0.2", "255.0.0", "127.0.0.1", "<Sub Net Mask>255.0.0"}),
                                         ({"127.0.0.2", "255.0.0.0", "127.x.0.1", "<Default Gateway>127.x.0.1"})}
@@ -274,8 +275,26 @@ Public Class SettingPages2Tests
             frm.Cmd7(0).PerformClick()
             Assert.Equal("入力したパラメーターに誤りがあります。確認してください。" & vbCr & "詳細：" & asCase(3), Messages.Last())
         Next
+        ' A name the printer's one-byte field cannot hold, as typed under a Japanese locale.
+        Dim oCulture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("ja-JP")
+        Try
+            frm.Text7(0).Text = "カードあ"
+            frm.Text7(1).Text = "127.0.0.2"
+            frm.Text7(3).Text = "127.0.0.1"
+            Answer(True)
+            frm.Cmd7(0).PerformClick()
+            Assert.Equal("プリンター名に使用できない文字が含まれています。", Messages.Last())
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = oCulture
+        End Try
         Assert.Equal(aiPage, UsbBytes("mode_page_45"))
-        Assert.Equal(6, Messages.Count)
+        Assert.Equal(8, Messages.Count)
+
+        ' A read that fails once the printer stops answering keeps the name last read, not the refused one.
+        WriteState("PDR43CX.state.txt", ReadState("PDR43CX.state.txt").Replace("printers = 2", "printers = 0"))
+        Assert.NotEqual(0, Common.GetModeSense(45))
+        Assert.Equal("USBPRT1   ", New String(Define.gtInfo.cPrinterName.Take(10).Select(Function(c) ChrW(c)).ToArray()))
 
         ' A part may be 0 only when it is written as 0.
         Dim cIPv4(3) As Byte
